@@ -327,42 +327,49 @@ Partial Public Class frmMain
         temp = GetCmdLine()
 
         If temp <> "" Then
-            ' The list is rebuilt only when FileToData returns a positive count. TITLE_NEW is
-            ' appended after the Counter loaded titles, at index Counter.
-            If FileToData(temp) > 0 Then
-                cboTitle.Tag = 0            '注！
-                cboTitle.Items.Clear()
-                Dim j0 As Integer
-                For j0 = 0 To Counter - 1
-                    cboTitle.Items.Add(Data(j0).title)
-                Next
-                cboTitle.Items.Add(TITLE_NEW)
-                cboTitle.SelectedIndex = Counter
-                cboTitle.Tag = 1            '注！
-                CurMode = 0
-                CurData = Counter + 1
-                InitControl()
-                UpdateDataNum()
-                SetStatus()
-
-                ' An XML file leaves CurPath and CurName unchanged.
-                If IsXml(temp) = False Then
-                    CurPath = temp
-                    CurName = Path.GetFileNameWithoutExtension(CurPath)
-                End If
-
-                SetTitleBar()
-
-                '2008.3.20
-                pr_caption = "小梁の設計"
-
-                ' After the reset the first loaded design is selected, not the TITLE_NEW entry
-                ' chosen above.
-                cboTitle.SelectedIndex = 0
-
-            End If
+            Call OpenFile(temp)
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Loads a data file, as the command line and 開く give it, and shows its first case.
+    ''' </summary>
+    Private Sub OpenFile(ByVal temp As String)
+        ' The list is rebuilt only when FileToData returns a positive count. TITLE_NEW is
+        ' appended after the Counter loaded titles, at index Counter.
+        If FileToData(temp) > 0 Then
+            cboTitle.Tag = 0            '注！
+            cboTitle.Items.Clear()
+            Dim j0 As Integer
+            For j0 = 0 To Counter - 1
+                cboTitle.Items.Add(Data(j0).title)
+            Next
+            cboTitle.Items.Add(TITLE_NEW)
+            cboTitle.SelectedIndex = Counter
+            cboTitle.Tag = 1            '注！
+            CurMode = 0
+            CurData = Counter + 1
+            InitControl()
+            UpdateDataNum()
+            SetStatus()
+
+            ' An XML file leaves CurPath and CurName unchanged.
+            If IsXml(temp) = False Then
+                CurPath = temp
+                CurName = Path.GetFileNameWithoutExtension(CurPath)
+            End If
+
+            SetTitleBar()
+
+            '2008.3.20
+            pr_caption = "小梁の設計"
+
+            ' After the reset the first loaded design is selected, not the TITLE_NEW entry
+            ' chosen above.
+            cboTitle.SelectedIndex = 0
+
+        End If
     End Sub
 
     Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

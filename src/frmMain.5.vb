@@ -177,6 +177,59 @@ Partial Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Load panel j shows load j of span nTarget1: its diagram, parameters with units, 片側/両側
+    ''' and its name. A span without that load leaves the panel blank.
+    ''' </summary>
+    Private Sub ShowLoadData(ByVal j As Integer)
+        Dim i, nType As Integer
+        Dim head_cmq(5) As Double
+
+        InitLoadData(j)
+        If nTarget1 < 0 Then Exit Sub
+        nType = dat_i1(nTarget1, 27 + j)
+        If nType <= 0 Or nType > MAX_CMQ_TYPE Then Exit Sub
+
+        head_cmq(0) = dat_f1(nTarget1, 0)
+        For i = 0 To 4
+            head_cmq(i + 1) = dat_f2(nTarget1, j, i)
+        Next
+        For i = 1 To load_def(nType, 0)
+            lblInp1(j, i - 1).Text = dis_inp1(load_def(nType, i))
+            lblInp2(j, i - 1).Text = FloatToStr(dat_f2(nTarget1, j, i - 1), 0) & " " & dis_inp2(load_def(nType, i))
+        Next
+        If dat_i2(nTarget1, j) = 1 Then
+            lblBoth(j).Text = "両側"
+        Else
+            lblBoth(j).Text = "片側"
+        End If
+        lblName(j).Text = dat_name(nTarget1, j)
+        lblDelete(j).Enabled = True
+
+        '荷重図
+        Dim bmp As New Bitmap(picLoad(j).Width, picLoad(j).Height)
+        Dim g As Graphics = Graphics.FromImage(bmp)
+        g.Clear(Color.White)
+        cur_x = 12 : cur_y = 0 : pr_gap = 0
+        pr_scale_x = pic_scale : pr_scale_y = pic_scale
+        PrintLoadShape(g, nType, head_cmq, 110.0, 60.0, 100.0)
+        g.Dispose()
+        picLoad(j).Image = bmp
+    End Sub
+
+    Private Sub InitLoadData(ByVal i As Integer)
+        Dim k As Integer
+
+        picLoad(i).Image = Nothing
+        For k = 0 To 4
+            lblInp1(i, k).Text = ""
+            lblInp2(i, k).Text = ""
+        Next
+        lblBoth(i).Text = ""
+        lblName(i).Text = ""
+        lblDelete(i).Enabled = False
+    End Sub
+
     Private Sub SetControl(Optional ByVal nStage As Integer = -1)
         ''全体設定
         Dim bFalg As Boolean

@@ -770,7 +770,7 @@ Module modMain
         If dat_i0(14) = 0 Then
             thl = bar_si(7)
         Else
-            thl = bar_ft(t_bar, 1)
+            thl = bar_ft(dat_i0(8), 1)
             wb = 1.5 * wb
         End If
         ' α = 4/(M/(Q·d) + 1) clamped to 1-2, using the largest |M|, the largest |Q| and the
@@ -1532,7 +1532,7 @@ Module modMain
 
     End Sub
 
-    Private Sub PrintFrame(ByVal g As Graphics, ByVal x1 As Single, ByVal y1 As Single _
+    Friend Sub PrintFrame(ByVal g As Graphics, ByVal x1 As Single, ByVal y1 As Single _
         , Optional ByVal nFlag As Integer = 0)
 
         Dim sp As Integer, sp_len As Integer
@@ -1566,7 +1566,7 @@ Module modMain
 
     End Sub
 
-    Private Sub PrintMomentCurve(ByVal g As Graphics, ByVal x1 As Single, ByVal y0 As Single, ByVal p As Integer)
+    Friend Sub PrintMomentCurve(ByVal g As Graphics, ByVal x1 As Single, ByVal y0 As Single, ByVal p As Integer)
 
         Dim i As Integer, j As Integer, sbt As Integer
         Dim ftg As Single, fth As Single, ftm As Single
@@ -1669,7 +1669,7 @@ Module modMain
 
     End Sub
 
-    Private Function GetSpanLength() As Integer
+    Friend Function GetSpanLength() As Integer
         ' Width per span in character columns: 10 up to seven spans, 7 beyond.
         If dat_i0(0) < 8 Then
             Return 10
@@ -2002,6 +2002,64 @@ Module modMain
                         End If
                         ' Returns 1 only at the closing 基本条件 tag. It returns 0 at the end of the
                         ' stream or on any exception.
+                        Return 1
+                    End If
+                End If
+            End While
+        Catch ex As Exception
+            Return 0
+        End Try
+
+        Return 0
+
+    End Function
+
+    Public Function ReadXml2(ByVal reader As XmlTextReader) As Integer
+
+        Dim wid As Integer = 0, nCnt As Integer = 0
+        Dim nLoad As Integer, nLoadIndex As Integer, nBoth As Integer
+        Dim param(5) As Double, sName As String
+        Dim j As Integer
+
+        Dim ctag As String = "" '現在のタグ名
+        Try
+            While reader.Read()
+                If reader.NodeType = XmlNodeType.Element Then
+                    ctag = reader.Name
+                    Select Case ctag
+                        Case "荷重の種別"
+                            dat_i0(14) = GetIntAttr(reader, "ID")
+                        Case TAG_SPAN
+                            wid = GetIntAttr(reader, "ID")
+                            nCnt = 0
+                            ' Status 2 marks a span that takes the loads of the previous span.
+                            If 0 < wid And wid <= 10 Then
+                                If GetIntAttr(reader, "Status") = 2 Then
+                                    dat_i1(wid - 1, 0) = 1
+                                Else
+                                    dat_i1(wid - 1, 0) = 0
+                                End If
+                            End If
+                        Case TAG_LOAD
+                            sName = ""
+                            ReadCmqData(reader, nLoad, nLoadIndex, param, nBoth, sName)
+                            ' Loads are stored in the order read; an unknown type is skipped.
+                            If 0 < wid And wid <= 10 And nCnt <= MAX_LOAD And _
+                                    0 < nLoadIndex And nLoadIndex <= MAX_CMQ_TYPE Then
+                                dat_i1(wid - 1, 27 + nCnt) = nLoadIndex
+                                dat_i1(wid - 1, 32 + nCnt) = nLoad
+                                For j = 0 To 4
+                                    dat_f2(wid - 1, nCnt, j) = param(j + 1)
+                                Next j
+                                dat_i2(wid - 1, nCnt) = nBoth
+                                dat_name(wid - 1, nCnt) = sName
+                                nCnt += 1
+                            End If
+                    End Select
+                ElseIf reader.NodeType = XmlNodeType.Text Then
+                    If ctag = "w" And 0 < wid And wid <= 10 Then dat_f1(wid - 1, 3) = StrToFloat(reader.Value())
+                ElseIf reader.NodeType = XmlNodeType.EndElement Then
+                    If reader.Name = TAG_CONTENTS2 Then
                         Return 1
                     End If
                 End If

@@ -1,0 +1,112 @@
+' Replacement of the outside component library (print part): the page state and the members
+' that write text, lines and boxes on a page. Written from the program's calls. It stands in the
+' global namespace so that PrintLine is found before Microsoft.VisualBasic's FileSystem.PrintLine.
+Imports System.Globalization
+
+Public Module PrintMod
+
+    ' Position of the current block on the page and the page's character grid (page units).
+    Public cur_x As Single, cur_y As Single
+    Public chrx As Single, chry As Single, line_h As Single
+    Public pr_scale_x As Single = 1.0F, pr_scale_y As Single = 1.0F
+    ''' <summary>Horizontal shift of texts and lines; pr_gap_def is its usual value.</summary>
+    Public pr_gap As Single, pr_gap_def As Single
+    Public pr_font_name As String = "IPAGothic"
+    Public pr_font_size1 As Single = 10.0F, pr_font_size2 As Single = 8.0F
+    Public pr_line_width As Single = 1.0F
+    ''' <summary>0: load terms in 10 lines, 1: in 13 lines with larger diagrams' room.</summary>
+    Public pr_cmq_form As Integer
+    Public pr_caption As String = ""
+    ''' <summary>Header width in characters and the space under the header.</summary>
+    Public pr_xw As Integer = 80, pr_yw As Integer = 15
+    Public _pdf As Integer
+
+    Sub New()
+        SetPrnMetrics()
+    End Sub
+
+    ''' <summary>The character grid from the first font size: 1/100 inch per unit, as PrintDocument draws.</summary>
+    Public Sub SetPrnMetrics()
+        chry = pr_font_size1 * 100.0F / 72.0F
+        chrx = chry / 2.0F
+        line_h = 1.4F * chry
+        pr_gap_def = CSng(Math.Round(chrx / 2.0F))
+    End Sub
+
+    Private Function PX(ByVal x As Single) As Single
+        Return cur_x + pr_gap + pr_scale_x * x
+    End Function
+
+    Private Function PY(ByVal y As Single) As Single
+        Return cur_y + pr_scale_y * y
+    End Function
+
+    ''' <summary>Returns y, then adds 1 to it.</summary>
+    Public Function Inc(ByRef y As Single) As Single
+        Inc = y
+        y += 1.0F
+    End Function
+
+    ''' <summary>Text at x, y page units from the block's origin.</summary>
+    Public Sub Print_0(ByVal g As Graphics, ByVal fn As Font, ByVal x As Single, ByVal y As Single, ByVal s As String)
+        g.DrawString(s, fn, Brushes.Black, cur_x + pr_gap + x, cur_y + y)
+    End Sub
+
+    ''' <summary>Text in row `row` (line heights) at column `col` (character widths), centred in the row.</summary>
+    Public Sub Print_1(ByVal g As Graphics, ByVal fn As Font, ByVal row As Single, ByVal col As Single, ByVal s As String)
+        If s Is Nothing Then Return
+        Dim y As Single = cur_y + row * line_h + (line_h - fn.GetHeight(g)) / 2.0F
+        g.DrawString(s, fn, Brushes.Black, cur_x + pr_gap + col * chrx, y)
+    End Sub
+
+    Public Sub Print_2(ByVal g As Graphics, ByVal fn As Font, ByVal row As Single _
+        , ByVal c1 As Single, ByVal s1 As String, ByVal c2 As Single, ByVal s2 As String)
+        Print_1(g, fn, row, c1, s1)
+        Print_1(g, fn, row, c2, s2)
+    End Sub
+
+    Public Sub Print_3(ByVal g As Graphics, ByVal fn As Font, ByVal row As Single _
+        , ByVal c1 As Single, ByVal s1 As String, ByVal c2 As Single, ByVal s2 As String _
+        , ByVal c3 As Single, ByVal s3 As String)
+        Print_2(g, fn, row, c1, s1, c2, s2)
+        Print_1(g, fn, row, c3, s3)
+    End Sub
+
+    Public Sub Print_4(ByVal g As Graphics, ByVal fn As Font, ByVal row As Single _
+        , ByVal c1 As Single, ByVal s1 As String, ByVal c2 As Single, ByVal s2 As String _
+        , ByVal c3 As Single, ByVal s3 As String, ByVal c4 As Single, ByVal s4 As String)
+        Print_2(g, fn, row, c1, s1, c2, s2)
+        Print_2(g, fn, row, c3, s3, c4, s4)
+    End Sub
+
+    ''' <summary>Line in page units from the block's origin; style 0 solid, 1 dashed, 2 dotted; flag 1 thin, 0 bold.</summary>
+    Public Sub PrintLine(ByVal g As Graphics, ByVal x1 As Single, ByVal y1 As Single _
+        , ByVal x2 As Single, ByVal y2 As Single, ByVal style As Integer, ByVal flag As Integer)
+        Dim p As New Pen(Color.Black, pr_line_width)
+        If flag = 0 Then p.Width = 2.0F * pr_line_width
+        If style = 1 Then p.DashStyle = Drawing2D.DashStyle.Dash
+        If style = 2 Then p.DashStyle = Drawing2D.DashStyle.Dot
+        g.DrawLine(p, PX(x1), PY(y1), PX(x2), PY(y2))
+    End Sub
+
+    Public Sub PrintBox(ByVal g As Graphics, ByVal x1 As Single, ByVal y1 As Single _
+        , ByVal x2 As Single, ByVal y2 As Single, ByVal flag As Integer)
+        PrintLine(g, x1, y1, x2, y1, 0, flag)
+        PrintLine(g, x2, y1, x2, y2, 0, flag)
+        PrintLine(g, x2, y2, x1, y2, 0, flag)
+        PrintLine(g, x1, y2, x1, y1, 0, flag)
+    End Sub
+
+    ''' <summary>Page header: caption, title (and n when above 0), user and date; cur_y moves below it.</summary>
+    Public Sub PrintTitle(ByVal g As Graphics, ByVal title As String, ByVal n As Integer)
+        Dim fn As New Font(pr_font_name, pr_font_size1)
+        Dim right As String = GetUserName() & "  " & Date.Today.ToString("yyyy/MM/dd", CultureInfo.InvariantCulture)
+        If n > 0 Then title &= " (" & n & ")"
+        Print_1(g, fn, 0, 0, pr_caption)
+        Print_1(g, fn, 0, pr_xw / 2.0F - Len(title) / 2.0F, title)
+        g.DrawString(right, fn, Brushes.Black, cur_x + pr_gap + pr_xw * chrx - g.MeasureString(right, fn).Width, cur_y + (line_h - fn.GetHeight(g)) / 2.0F)
+        PrintLine(g, 0, line_h, pr_xw * chrx, line_h, 0, 1)
+        cur_y += 2.0F * line_h + pr_yw
+    End Sub
+
+End Module

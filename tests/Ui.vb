@@ -1,0 +1,109 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Threading
+
+' Test helper: runs every UI step on one STA thread, as Windows Forms needs, and answers the
+' modal windows that a step opens.
+Public Module Ui
+
+    Private ReadOnly Jobs As New BlockingCollection(Of Action)
+    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Private ReadOnly Answered As New HashSet(Of Form)
+    Private UiThread As Thread
+    Private Ticker As System.Windows.Forms.Timer
+
+    Private Sub Start()
+        If UiThread IsNot Nothing Then Return
+        UiThread = New Thread(Sub()
+                                  Ticker = New System.Windows.Forms.Timer With {.Interval = 100}
+                                  AddHandler Ticker.Tick, AddressOf Tick
+                                  For Each job As Action In Jobs.GetConsumingEnumerable()
+                                      job()
+                                  Next
+                              End Sub)
+        UiThread.SetApartmentState(ApartmentState.STA)
+        UiThread.IsBackground = True
+        UiThread.Start()
+    End Sub
+
+    ''' <summary>Runs a on the UI thread and waits for it; its exception is thrown here.</summary>
+    Public Sub Run(ByVal a As Action)
+        Dim err As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
+        SyncLock Jobs
+            Start()
+        End SyncLock
+        Jobs.Add(Sub()
+                     Try
+                         a()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         err = ex
+                     Finally
+                         Answers.Clear()
+                         Ticker.Stop()
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(120000) Then Throw New TimeoutException("UI step did not end")
+        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
+    End Sub
+
+    ''' <summary>The next modal window that opens gets act (called on the UI thread).</summary>
+    Public Sub OnDialog(ByVal act As Action(Of Form))
+        Answers.Enqueue(act)
+        Ticker.Start()
+    End Sub
+
+    Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
+        If Answers.Count = 0 Then Ticker.Stop() : Return
+        For Each f As Form In Application.OpenForms
+            If f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f) Then
+                Answered.Add(f)
+                Answers.Dequeue()(f)
+                Return
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Clicks the button of a dialog or message box whose text starts with one of the words.</summary>
+    Public Sub Press(ByVal f As Form, ByVal ParamArray words() As String)
+        For Each c As Control In AllControls(f)
+            If TypeOf c Is Button Then
+                For Each w As String In words
+                    If c.Text.Replace("&", "").StartsWith(w) Then CType(c, Button).PerformClick() : Return
+                Next
+            End If
+        Next
+        Throw New InvalidOperationException("no button " & String.Join("/", words) & " on " & f.Text)
+    End Sub
+
+    Public Iterator Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
+        For Each c As Control In parent.Controls
+            Yield c
+            For Each d As Control In AllControls(c)
+                Yield d
+            Next
+        Next
+    End Function
+
+    ''' <summary>The message of the open message box (its labels' text).</summary>
+    Public Function MessageText(ByVal f As Form) As String
+        Dim s As String = ""
+        For Each fi As FieldInfo In f.GetType().GetFields(BindingFlags.NonPublic Or BindingFlags.Instance)
+            If fi.FieldType Is GetType(String) Then s &= CStr(fi.GetValue(f)) & vbLf
+        Next
+        Return s
+    End Function
+
+    Public Sub ClickLink(ByVal l As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
+    End Sub
+
+    ''' <summary>A private field or function of the main form, read as the program holds it.</summary>
+    Public Function Field(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+End Module
