@@ -162,7 +162,7 @@ Namespace COMPONENT.RC.CTypeMain
         ''' <summary>
         ''' Draws the load diagram of type t from cur_x, cur_y in units scaled by pr_scale_x and
         ''' pr_scale_y: the beam lin_x long at height base, the loads up to lin_y above it, and the
-        ''' values under it.
+        ''' values in two lines under it.
         ''' </summary>
         Public Sub PrintLoadShape(ByVal g As Graphics, ByVal t As Integer, ByVal head() As Double _
             , ByVal lin_x As Single, ByVal lin_y As Single, ByVal base As Single)
@@ -231,8 +231,8 @@ Namespace COMPONENT.RC.CTypeMain
                     s1 &= InpName(k) & "=" & v & " "
                 End If
             Next
-            g.DrawString(s1.Trim(), fn, Brushes.Black, X(0), Y(base - lin_y) - 1.2F * fn.GetHeight(g))
-            g.DrawString(s2, fn, Brushes.Black, X(0), Y(base + 2 * d))
+            g.DrawString(s1.Trim(), fn, Brushes.Black, X(0), Y(base + 2 * d))
+            g.DrawString(s2, fn, Brushes.Black, X(0), Y(base + 2 * d) + fn.GetHeight(g))
         End Sub
 
         Private Sub DrawArrow(ByVal g As Graphics, ByVal p As Pen, ByVal x As Single, ByVal y1 As Single, ByVal y2 As Single)

@@ -102,10 +102,11 @@ Public Module PrintMod
         Dim fn As New Font(pr_font_name, pr_font_size1)
         Dim right As String = GetUserName() & "  " & Date.Today.ToString("yyyy/MM/dd", CultureInfo.InvariantCulture)
         If n > 0 Then title &= " (" & n & ")"
-        Print_1(g, fn, 0, 0, pr_caption)
-        Print_1(g, fn, 0, pr_xw / 2.0F - Len(title) / 2.0F, title)
-        g.DrawString(right, fn, Brushes.Black, cur_x + pr_gap + pr_xw * chrx - g.MeasureString(right, fn).Width, cur_y + (line_h - fn.GetHeight(g)) / 2.0F)
-        PrintLine(g, 0, line_h, pr_xw * chrx, line_h, 0, 1)
+        ' Like every block, the header starts at row 1: row 0 is the last row of the block before.
+        Print_1(g, fn, 1, 0, pr_caption)
+        Print_1(g, fn, 1, pr_xw / 2.0F - Len(title) / 2.0F, title)
+        g.DrawString(right, fn, Brushes.Black, cur_x + pr_gap + pr_xw * chrx - g.MeasureString(right, fn).Width, cur_y + line_h + (line_h - fn.GetHeight(g)) / 2.0F)
+        PrintLine(g, 0, 2 * line_h, pr_xw * chrx, 2 * line_h, 0, 1)
         cur_y += 2.0F * line_h + pr_yw
     End Sub
 
