@@ -56,3 +56,53 @@ Public Module App
     End Function
 
 End Module
+
+Public Module Steps
+
+    ''' <summary>Equal to 0.1 % of expected (or 0.001 near zero).</summary>
+    Public Sub Near(ByVal expected As Double, ByVal actual As Double)
+        Assert.InRange(actual, expected - Math.Max(0.001, Math.Abs(expected) * 0.001), expected + Math.Max(0.001, Math.Abs(expected) * 0.001))
+    End Sub
+
+    Public Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
+        Return CType(parent.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Load i of the chosen span through its 編集 link: type t, its parameters, name, 両側.</summary>
+    Public Sub EditLoad(ByVal f As frmMain, ByVal i As Integer, ByVal t As Integer, ByVal values() As Double _
+        , Optional ByVal name As String = "", Optional ByVal both As Boolean = False)
+        OnDialog(Sub(d)
+                     Dim fl As frmInputLoad = CType(d, frmInputLoad)
+                     fl.cboType.SelectedIndex = t - If(t > MAX_CMQ_NORMAL, MAX_CMQ_NORMAL + 1, 1)
+                     For k As Integer = 0 To values.Length - 1
+                         Find(Of TextBox)(fl, "txtInp" & k).Text = CStr(values(k))
+                     Next
+                     fl.txtName.Text = name
+                     fl.chkBoth.Checked = both
+                     fl.btnOk.PerformClick()
+                 End Sub)
+        ClickLink(Find(Of LinkLabel)(f, "LinkEdit" & i))
+    End Sub
+
+    ''' <summary>Answers the file dialog that item opens with file.</summary>
+    Public Sub FileDialog(ByVal item As ToolStripItem, ByVal file As String)
+        OnDialog(Sub(d)
+                     Dim cbs As List(Of ComboBox) = AllControls(d).OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).ToList()
+                     cbs(cbs.Count - 1).Text = file
+                     Press(d, "Save", "Open")
+                 End Sub)
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>A case through the screen: title, spans (L, B, D, φ) each with the typed self-weight w, calculated.</summary>
+    Public Sub EnterCase(ByVal f As frmMain, ByVal name As String, ByVal w As Double, ByVal ParamArray beams()() As Double)
+        f.txtTitle.Text = name
+        AddBeams(f, beams)
+        For k As Integer = 0 To beams.Length - 1
+            SetSpanWeight(f, k, w)
+        Next
+        f.TabStage.SelectedIndex = 0
+        f.btnCalc.PerformClick()
+    End Sub
+
+End Module

@@ -60,7 +60,9 @@ Public Module Ui
         For Each f As Form In Application.OpenForms
             If f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f) Then
                 Answered.Add(f)
-                Answers.Dequeue()(f)
+                ' Posted, so that the tick returns and can answer a window that act opens in turn.
+                Dim act As Action(Of Form) = Answers.Dequeue()
+                f.BeginInvoke(New Action(Sub() act(f)))
                 Return
             End If
         Next
