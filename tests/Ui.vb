@@ -1,4 +1,5 @@
 Imports System.Collections.Concurrent
+Imports System.Linq
 Imports System.Reflection
 Imports System.Threading
 
@@ -40,6 +41,10 @@ Public Module Ui
                      Catch ex As Exception
                          err = ex
                      Finally
+                         ' A step that failed leaves no window behind for the next one.
+                         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                             f.Dispose()
+                         Next
                          Answers.Clear()
                          Ticker.Stop()
                          done.Set()
