@@ -187,21 +187,37 @@ Namespace COMPONENT.RCS8.Common
             PutSetting("CmqView", pic_scale.ToString(CultureInfo.InvariantCulture))
         End Sub
 
-        ''' <summary>Reads a fixed-length Shift_JIS field; flag 1 also trims leading blanks.</summary>
+        ' VB file numbers belong to the assembly that opened the file, so the caller's own channel
+        ' is taken from the VB runtime: the bytes move its file position as FileGet/FilePut do.
+        Private Function CallerFile(ByVal caller As Reflection.Assembly, ByVal fileNo As Integer) As Object
+            Return GetType(FileSystem).GetMethod("GetChannelObj", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static _
+                , Nothing, New Type() {GetType(Reflection.Assembly), GetType(Integer)}, Nothing).Invoke(Nothing, New Object() {caller, fileNo})
+        End Function
+
+        Private Function FileMethod(ByVal f As Object, ByVal name As String) As Reflection.MethodInfo
+            Return f.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+        End Function
+
+        ''' <summary>Reads a fixed-length Shift_JIS field of the caller's file fileNo; flag 1 also trims leading blanks.</summary>
+        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
         Public Function ReadOldString(ByVal fileNo As Integer, ByVal bytes As Integer, ByVal flag As Integer) As String
-            Dim buf(bytes - 1) As Byte, b As Byte, n As Integer = bytes
+            Dim f As Object = CallerFile(Reflection.Assembly.GetCallingAssembly(), fileNo)
+            Dim getByte As Reflection.MethodInfo = FileMethod(f, "GetByte")
+            Dim buf(bytes - 1) As Byte, n As Integer = bytes
             For i As Integer = 0 To bytes - 1
-                FileGet(fileNo, b)
-                buf(i) = b
-                If b = 0 And n = bytes Then n = i
+                buf(i) = CByte(getByte.Invoke(f, New Object() {-1L}))
+                If buf(i) = 0 And n = bytes Then n = i
             Next
             Dim s As String = Text.Encoding.GetEncoding(932).GetString(buf, 0, n).TrimEnd(" "c)
             If flag = 1 Then s = s.TrimStart(" "c)
             Return s
         End Function
 
-        ''' <summary>Writes s as a Shift_JIS field of exactly bytes bytes, padded with blanks (flag -1) or NULs.</summary>
+        ''' <summary>Writes s to the caller's file fileNo as a Shift_JIS field of exactly bytes bytes, padded with blanks (flag -1) or NULs.</summary>
+        <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.NoInlining)>
         Public Sub WriteOldString(ByVal fileNo As Integer, ByVal bytes As Integer, ByVal s As String, ByVal flag As Integer)
+            Dim f As Object = CallerFile(Reflection.Assembly.GetCallingAssembly(), fileNo)
+            Dim putByte As Reflection.MethodInfo = FileMethod(f, "PutByte")
             Dim enc As Text.Encoding = Text.Encoding.GetEncoding(932)
             If s Is Nothing Then s = ""
             Dim buf() As Byte = enc.GetBytes(s)
@@ -212,7 +228,7 @@ Namespace COMPONENT.RCS8.Common
             Dim pad As Byte = 0
             If flag = -1 Then pad = 32
             For i As Integer = 0 To bytes - 1
-                If i < buf.Length Then FilePut(fileNo, buf(i)) Else FilePut(fileNo, pad)
+                putByte.Invoke(f, New Object() {-1L, If(i < buf.Length, buf(i), pad), False})
             Next
         End Sub
 

@@ -84,13 +84,18 @@ Public Module Steps
         ClickLink(Find(Of LinkLabel)(f, "LinkEdit" & i))
     End Sub
 
-    ''' <summary>Answers the file dialog that item opens with file.</summary>
-    Public Sub FileDialog(ByVal item As ToolStripItem, ByVal file As String)
+    ''' <summary>The next window, a file dialog, takes file; after then answers the window that follows.</summary>
+    Public Sub AnswerFile(ByVal file As String, Optional ByVal after As Action(Of Form) = Nothing)
         OnDialog(Sub(d)
                      Dim cbs As List(Of ComboBox) = AllControls(d).OfType(Of ComboBox).Where(Function(c) c.GetType() Is GetType(ComboBox)).ToList()
                      cbs(cbs.Count - 1).Text = file
+                     If after IsNot Nothing Then OnDialog(after)
                      Press(d, "Save", "Open")
                  End Sub)
+    End Sub
+
+    Public Sub FileDialog(ByVal item As ToolStripItem, ByVal file As String, Optional ByVal after As Action(Of Form) = Nothing)
+        AnswerFile(file, after)
         item.PerformClick()
     End Sub
 

@@ -12,6 +12,7 @@ Public Module Ui
     Private ReadOnly Answered As New HashSet(Of Form)
     Private UiThread As Thread
     Private Ticker As System.Windows.Forms.Timer
+    Private DialogError As Exception
 
     Private Sub Start()
         If UiThread IsNot Nothing Then Return
@@ -36,10 +37,13 @@ Public Module Ui
         End SyncLock
         Jobs.Add(Sub()
                      Try
+                         DialogError = Nothing
+                         Ticker.Start()
                          a()
                          Application.DoEvents()
+                         err = DialogError
                      Catch ex As Exception
-                         err = ex
+                         err = If(DialogError, ex)
                      Finally
                          ' A step that failed leaves no window behind for the next one.
                          For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -57,17 +61,27 @@ Public Module Ui
     ''' <summary>The next modal window that opens gets act (called on the UI thread).</summary>
     Public Sub OnDialog(ByVal act As Action(Of Form))
         Answers.Enqueue(act)
-        Ticker.Start()
     End Sub
 
+    ' A modal window that no answer awaits, or an answer that fails, ends the step with an error
+    ' instead of leaving the window open.
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-        If Answers.Count = 0 Then Ticker.Stop() : Return
         For Each f As Form In Application.OpenForms
             If f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f) Then
                 Answered.Add(f)
+                Dim act As Action(Of Form) = Sub(w) Throw New InvalidOperationException("unexpected window: " & w.Text & " " & MessageText(w))
+                If Answers.Count > 0 Then act = Answers.Dequeue()
                 ' Posted, so that the tick returns and can answer a window that act opens in turn.
-                Dim act As Action(Of Form) = Answers.Dequeue()
-                f.BeginInvoke(New Action(Sub() act(f)))
+                f.BeginInvoke(New Action(Sub()
+                                             Try
+                                                 act(f)
+                                             Catch ex As Exception
+                                                 If DialogError Is Nothing Then DialogError = ex
+                                                 For Each w As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                                     w.Close()
+                                                 Next
+                                             End Try
+                                         End Sub))
                 Return
             End If
         Next
