@@ -9,7 +9,7 @@ Public Module Ui
 
     Private ReadOnly Jobs As New BlockingCollection(Of Action)
     Private ReadOnly Answers As New Queue(Of Action(Of Form))
-    Private ReadOnly Answered As New HashSet(Of Form)
+    Private ReadOnly Answered As New Dictionary(Of Form, Integer)
     Private UiThread As Thread
     Private Ticker As System.Windows.Forms.Timer
     Private DialogError As Exception
@@ -66,25 +66,38 @@ Public Module Ui
     ' A modal window that no answer awaits, or an answer that fails, ends the step with an error
     ' instead of leaving the window open.
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms
-            If f.Modal AndAlso f.Visible AndAlso Not Answered.Contains(f) Then
-                Answered.Add(f)
-                Dim act As Action(Of Form) = Sub(w) Throw New InvalidOperationException("unexpected window: " & w.Text & " " & MessageText(w))
-                If Answers.Count > 0 Then act = Answers.Dequeue()
-                ' Posted, so that the tick returns and can answer a window that act opens in turn.
-                f.BeginInvoke(New Action(Sub()
-                                             Try
-                                                 act(f)
-                                             Catch ex As Exception
-                                                 If DialogError Is Nothing Then DialogError = ex
-                                                 For Each w As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                                     w.Close()
-                                                 Next
-                                             End Try
-                                         End Sub))
-                Return
-            End If
-        Next
+        Try
+            Dim open As List(Of Form) = Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+            ' A dialog's window may be shown again (PrintDialog keeps its own).
+            For Each x As Form In Answered.Keys.Where(Function(k) Not open.Contains(k)).ToList()
+                Answered.Remove(x)
+            Next
+            For Each f As Form In open.Where(Function(x) Answered.ContainsKey(x)).ToList()
+                Answered(f) += 1
+                If Answered(f) = 100 Then
+                    If DialogError Is Nothing Then DialogError = New TimeoutException("window left open: " & f.Text)
+                    f.Close()
+                End If
+            Next
+            Dim w As Form = open.FirstOrDefault(Function(x) Not Answered.ContainsKey(x))
+            If w Is Nothing Then Return
+            Answered.Add(w, 0)
+            Dim act As Action(Of Form) = Sub(x) Throw New InvalidOperationException("unexpected window: " & x.Text & " " & MessageText(x))
+            If Answers.Count > 0 Then act = Answers.Dequeue()
+            ' Posted, so that the tick returns and can answer a window that act opens in turn.
+            w.BeginInvoke(New Action(Sub()
+                                         Try
+                                             act(w)
+                                         Catch ex As Exception
+                                             If DialogError Is Nothing Then DialogError = ex
+                                             For Each m As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                                 m.Close()
+                                             Next
+                                         End Try
+                                     End Sub))
+        Catch ex As Exception
+            If DialogError Is Nothing Then DialogError = ex
+        End Try
     End Sub
 
     ''' <summary>Clicks the button of a dialog or message box whose text starts with one of the words.</summary>

@@ -8,6 +8,8 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.cons
 out=tests/bin/Debug/net48
 rm -f "$out/results.xml"
 export LANG=ja_JP.UTF-8 MONO_IOMAP=all
+# The tests keep their settings apart from the user's.
+export XDG_CONFIG_HOME=$(mktemp -d)
 xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" "$out/RBeam2.Tests.dll" -parallel none -noshadow -xml "$out/results.xml"
 if [ ! -f "$out/results.xml" ]; then echo "0 passed, 1 failed"; exit 1; fi
 python3 - "$out/results.xml" <<'PY'
