@@ -68,7 +68,7 @@ Public Class frmInputLoad
         Next
         cur_x = 20 : cur_y = 0 : pr_gap = 0
         pr_scale_x = 1.0 : pr_scale_y = 1.0
-        PrintLoadShape(e.Graphics, cboType.SelectedIndex + nFirst, head_cmq, 110.0, 50.0, 80.0)
+        PrintLoadShape(e.Graphics, cboType.SelectedIndex + nFirst, head_cmq, 110.0, 40.0, 60.0)
     End Sub
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click

@@ -231,8 +231,8 @@ Namespace COMPONENT.RC.CTypeMain
                     s1 &= InpName(k) & "=" & v & " "
                 End If
             Next
-            g.DrawString(s1.Trim(), fn, Brushes.Black, X(0), Y(base + 2 * d))
-            g.DrawString(s2, fn, Brushes.Black, X(0), Y(base + 2 * d) + fn.GetHeight(g))
+            DrawText(g, s1.Trim(), fn, X(0), Y(base + 2 * d))
+            DrawText(g, s2, fn, X(0), Y(base + 2 * d) + TextHeight(g, fn))
         End Sub
 
         Private Sub DrawArrow(ByVal g As Graphics, ByVal p As Pen, ByVal x As Single, ByVal y1 As Single, ByVal y2 As Single)

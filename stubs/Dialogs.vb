@@ -104,7 +104,7 @@ Namespace COMPONENT.RCS8.Common
             Next
         End Sub
 
-        Private Sub Move(ByVal d As Integer)
+        Private Sub MoveItem(ByVal d As Integer)
             Dim i As Integer = lstData.SelectedIndex
             If i < 0 Or i + d < 0 Or i + d >= m_Count Then Return
             Dim t As Integer = order(i) : order(i) = order(i + d) : order(i + d) = t
@@ -113,11 +113,11 @@ Namespace COMPONENT.RCS8.Common
         End Sub
 
         Private Sub btnUp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUp.Click
-            Move(-1)
+            MoveItem(-1)
         End Sub
 
         Private Sub btnDown_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDown.Click
-            Move(1)
+            MoveItem(1)
         End Sub
 
         Private Sub btnOk_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOk.Click

@@ -41,6 +41,45 @@ Public Module PrintMod
         Return cur_y + pr_scale_y * y
     End Function
 
+    ' Page units per point on the surface g: printer and preview pages are in 1/100 inch.
+    Private Function UnitsPerPoint(ByVal g As Graphics) As Single
+        Dim r As Single
+        Select Case g.PageUnit
+            Case GraphicsUnit.Display : r = 100.0F / 72.0F
+            Case GraphicsUnit.Point : r = 1.0F
+            Case GraphicsUnit.Inch : r = 1.0F / 72.0F
+            Case GraphicsUnit.Document : r = 300.0F / 72.0F
+            Case GraphicsUnit.Millimeter : r = 25.4F / 72.0F
+            Case Else : r = g.DpiY / 72.0F
+        End Select
+        Return r / g.PageScale
+    End Function
+
+    ''' <summary>
+    ''' Draws s with its top left at x, y (page units), or with its right end at x. The text is
+    ''' drawn as outlines: Mono's GDI+ printer surface places DrawString text at coordinates taken
+    ''' as points while it draws lines and paths in page units, so outlines stand where the lines
+    ''' do on a printed page, a preview and the screen alike.
+    ''' </summary>
+    Friend Sub DrawText(ByVal g As Graphics, ByVal s As String, ByVal fn As Font, ByVal x As Single, ByVal y As Single, Optional ByVal right As Boolean = False)
+        Dim em As Single = fn.SizeInPoints * UnitsPerPoint(g)
+        Using gp As New Drawing2D.GraphicsPath
+            If right Then
+                Dim sf As New StringFormat(StringFormat.GenericTypographic)
+                sf.Alignment = StringAlignment.Far
+                gp.AddString(s, fn.FontFamily, fn.Style, em, New RectangleF(x - 10000.0F, y, 10000.0F, 2.0F * em), sf)
+            Else
+                gp.AddString(s, fn.FontFamily, fn.Style, em, New PointF(x, y), StringFormat.GenericTypographic)
+            End If
+            g.FillPath(Brushes.Black, gp)
+        End Using
+    End Sub
+
+    ''' <summary>The line height of fn on g, in page units.</summary>
+    Friend Function TextHeight(ByVal g As Graphics, ByVal fn As Font) As Single
+        Return fn.SizeInPoints * UnitsPerPoint(g) * fn.FontFamily.GetLineSpacing(fn.Style) / fn.FontFamily.GetEmHeight(fn.Style)
+    End Function
+
     ''' <summary>Returns y, then adds 1 to it.</summary>
     Public Function Inc(ByRef y As Single) As Single
         Inc = y
@@ -49,14 +88,14 @@ Public Module PrintMod
 
     ''' <summary>Text at x, y page units from the block's origin.</summary>
     Public Sub Print_0(ByVal g As Graphics, ByVal fn As Font, ByVal x As Single, ByVal y As Single, ByVal s As String)
-        g.DrawString(s, fn, Brushes.Black, cur_x + pr_gap + x, cur_y + y)
+        DrawText(g, s, fn, cur_x + pr_gap + x, cur_y + y)
     End Sub
 
     ''' <summary>Text in row `row` (line heights) at column `col` (character widths), centred in the row.</summary>
     Public Sub Print_1(ByVal g As Graphics, ByVal fn As Font, ByVal row As Single, ByVal col As Single, ByVal s As String)
         If s Is Nothing Then Return
-        Dim y As Single = cur_y + row * line_h + (line_h - fn.GetHeight(g)) / 2.0F
-        g.DrawString(s, fn, Brushes.Black, cur_x + pr_gap + col * chrx, y)
+        Dim y As Single = cur_y + row * line_h + (line_h - TextHeight(g, fn)) / 2.0F
+        DrawText(g, s, fn, cur_x + pr_gap + col * chrx, y)
     End Sub
 
     Public Sub Print_2(ByVal g As Graphics, ByVal fn As Font, ByVal row As Single _
@@ -105,7 +144,7 @@ Public Module PrintMod
         ' Like every block, the header starts at row 1: row 0 is the last row of the block before.
         Print_1(g, fn, 1, 0, pr_caption)
         Print_1(g, fn, 1, pr_xw / 2.0F - Len(title) / 2.0F, title)
-        g.DrawString(right, fn, Brushes.Black, cur_x + pr_gap + pr_xw * chrx - g.MeasureString(right, fn).Width, cur_y + line_h + (line_h - fn.GetHeight(g)) / 2.0F)
+        DrawText(g, right, fn, cur_x + pr_gap + pr_xw * chrx, cur_y + line_h + (line_h - TextHeight(g, fn)) / 2.0F, True)
         PrintLine(g, 0, 2 * line_h, pr_xw * chrx, 2 * line_h, 0, 1)
         cur_y += 2.0F * line_h + pr_yw
     End Sub

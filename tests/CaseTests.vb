@@ -24,7 +24,10 @@ Public Class CaseTests
                    EnterCase(f, "A", 10, {6, 300, 600, 1}, {6, 300, 600, 1})
                    Assert.Equal("45", Cell(f, 0, 3))
                    f.btnPutData.PerformClick()
+                   ' The next case starts empty.
                    Assert.Equal("", Cell(f, 0, 3))
+                   Assert.Equal(0.0, dat_f1(1, 3))
+                   Assert.Equal(0.0, dat_f1(1, 0))
 
                    ' Two spans with one beam: the second span has no length.
                    f.txtTitle.Text = "L=0"
@@ -50,8 +53,7 @@ Public Class CaseTests
         Ui.Run(Sub()
                    Dim f As frmMain = StartMain()
                    ThreeCases(f)
-                   ' A new case has no title of its own: 無題.
-                   Shows(f, "4 / 3", "無題")
+                   Shows(f, "4 / 3", "")
                    Assert.Equal({"A", "B", "C", "新しいデータ"}, f.cboTitle.Items.Cast(Of String).ToArray())
                    f.btnBefore.PerformClick()
                    Shows(f, "3 / 3", "C")
@@ -66,6 +68,7 @@ Public Class CaseTests
                    Assert.False(f.btnBefore.Enabled)
                    f.mnuNextData.PerformClick()
                    Shows(f, "2 / 3", "B")
+                   ' The new case comes back as it was left; an empty title is kept as 無題.
                    f.btnNewData.PerformClick()
                    Shows(f, "4 / 3", "無題")
                    f.cboTitle.SelectedIndex = 2
