@@ -54,16 +54,21 @@ Public Class PrintTests
                    Assert.Equal("2スパン", f.txtTitle.Text)
                    Assert.Equal(6.0, dat_f1(0, 0))
 
-                   ' The preview shows the same pages.
+                   ' The preview shows the same pages through a controller of its own, not the one
+                   ' that the print dialog gave the document, which printing keeps.
+                   Dim printing As PrintController = f.PrintDocument1.PrintController, previewing As PrintController = Nothing
                    Dim shown As List(Of String) = Pages(f, Sub()
                                                                OnDialog(Sub(d)
                                                                             Application.DoEvents()
                                                                             d.Refresh()
+                                                                            previewing = f.PrintDocument1.PrintController
                                                                             d.Close()
                                                                         End Sub)
                                                                f.mnuPreview.PerformClick()
                                                            End Sub)
                    Assert.Equal(3, shown.Count)
+                   Assert.NotSame(printing, previewing)
+                   Assert.Same(printing, f.PrintDocument1.PrintController)
                    f.Dispose()
                End Sub)
     End Sub
