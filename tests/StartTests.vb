@@ -47,8 +47,56 @@ Public Class StartTests
                    Assert.Equal(45.0, Math.Abs(dat_f1(0, 12)), 3)
                    Assert.Equal(45.0, Math.Abs(dat_f1(1, 10)), 3)
                    Assert.Equal("45", Cell(f, 0, 3))
+                   ' The moment diagram is drawn for a result, and not for an error.
+                   Assert.True(Ink(f.picMoment) > 50)
+                   f.TabStage.SelectedIndex = 0
+                   f.cboSpan.SelectedIndex = 2
+                   f.btnCalc.PerformClick()
+                   Assert.Equal("Lの値に誤りがある", f.lblWarning.Text)
+                   Assert.Equal(0, Ink(f.picMoment))
                    f.Dispose()
                End Sub)
+    End Sub
+
+    Private Shared Function Ink(ByVal c As Control) As Integer
+        Dim bmp As New Bitmap(c.Width, c.Height), n As Integer = 0
+        c.DrawToBitmap(bmp, New Rectangle(0, 0, c.Width, c.Height))
+        For y As Integer = 0 To bmp.Height - 1
+            For x As Integer = 0 To bmp.Width - 1
+                If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
+    <Fact>
+    Public Sub BeamRowIsEditedInItsDialog()
+        Dim warned As String = ""
+        Ui.Run(Sub()
+                   Dim f As frmMain = StartMain()
+                   AddBeams(f, {6, 300, 600, 1}, {5, 300, 600, 1})
+                   OnDialog(Sub(m)
+                                warned = MessageText(m)
+                                Press(m, "OK")
+                            End Sub)
+                   ClickLink(f.LinkUpdate)
+                   f.lvBeamData.Items(1).Selected = True
+                   OnDialog(Sub(d)
+                                Dim fb As frmInputBeam = CType(d, frmInputBeam)
+                                Activate(fb)
+                                Assert.Equal("5", fb.txtDatf0.Text)
+                                Assert.Equal("完了", fb.btnOk.Text)
+                                fb.txtDatf0.Text = "4.5"
+                                fb.txtDatf2.Text = "550"
+                                fb.btnOk.PerformClick()
+                            End Sub)
+                   ClickLink(f.LinkUpdate)
+                   Assert.Equal("  4.50", f.lvBeamData.Items(1).SubItems(1).Text)
+                   Assert.Equal("  550", f.lvBeamData.Items(1).SubItems(3).Text)
+                   Assert.Equal("  6.00", f.lvBeamData.Items(0).SubItems(1).Text)
+                   f.Dispose()
+               End Sub)
+        Assert.Contains("選択", warned)
     End Sub
 
 End Class

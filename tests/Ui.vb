@@ -130,6 +130,11 @@ Public Module Ui
         Return s
     End Function
 
+    ''' <summary>What a window manager does when a window is shown: Xvfb has none.</summary>
+    Public Sub Activate(ByVal f As Form)
+        GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {EventArgs.Empty})
+    End Sub
+
     Public Sub ClickLink(ByVal l As LinkLabel)
         GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance) _
             .Invoke(l, New Object() {New LinkLabelLinkClickedEventArgs(l.Links(0))})
