@@ -139,7 +139,7 @@ Namespace COMPONENT.RCS8.Common
             End Try
         End Function
 
-        Public Function GetUserName() As String
+        Friend Function GetUserName() As String
             Return m_User
         End Function
 
