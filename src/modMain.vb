@@ -576,7 +576,7 @@ Module modMain
                 work(k, 3) = dat_f1(k - 1, 7)
             Else
                 ' Centre moment = M0 + (left − right end moments)/2. The shears add the end-moment
-                ' change over L to the simple-beam shears and keep only the magnitude.
+                ' change over L to the fixed-end shears and keep only the magnitude.
                 work(k, 2) = dat_f1(k - 1, 6) + (work(k, 0) - work(k, 1)) / 2.0
                 work(k, 3) = -dat_f1(k - 1, 7)
                 work(k, 4) = dat_f1(k - 1, 8)
@@ -637,8 +637,8 @@ Module modMain
                 dat_f1(p, 11) = dat_f1(p, 6) - 0.75 * ixb
             Next p
         End If
-        ' Applied end moments are added after the coefficients, and shears are the simple-beam
-        ' magnitudes.
+        ' Applied end moments are added after the coefficients, and shears are the fixed-end
+        ' shears' magnitudes.
         dat_f1(0, 10) = dat_f1(0, 10) + dat_f0(2)
         dat_f1(n - 1, 12) = dat_f1(n - 1, 12) + dat_f0(3)
         For i = 0 To n - 1

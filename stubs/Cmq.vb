@@ -1,5 +1,5 @@
 ' Replacement of the outside component library (load-term part): the 20 load types (荷重形), their
-' fixed-end moments, simple-beam moments and reactions, deflection terms and diagrams, as
+' fixed-end moments and shears, simple-beam moments, deflection terms and diagrams, as
 ' ../shared/LOADS.md fixes them. Written from the program's calls.
 Namespace COMPONENT.RC.CTypeMain
 
@@ -126,7 +126,8 @@ Namespace COMPONENT.RC.CTypeMain
                 c(0) = Sum(segs, pts, Function(x) x * (L - x) * (L - x) / (L * L), 0.0, e)
                 c(1) = Sum(segs, pts, Function(x) x * x * (L - x) / (L * L), 0.0, e)
                 c(2) = Moment(segs, pts, L, L / 2.0)
-                c(3) = Sum(segs, pts, Function(x) (L - x) / L, 0.0, e)
+                ' Fixed-end shears: the simple-beam reactions and the end-moment difference over L.
+                c(3) = Sum(segs, pts, Function(x) (L - x) / L, 0.0, e) + (c(0) - c(1)) / L
                 c(4) = Sum(segs, pts, Function(x) 1.0, 0.0, e) - c(3)
             Else
                 c(0) = Sum(segs, pts, Function(x) x, 0.0, e)

@@ -94,8 +94,26 @@ Public Class LoadTests
     End Sub
 
     ''' <summary>
+    ''' Two pinned spans of two_cases.xml, each with w = 10 and P = 20 at a = 2 m: the end moments
+    ''' are 0, 65, 0, so statics gives the end shears 32.5 / 47.5 and 54.17 / 25.83.
+    ''' </summary>
+    <Fact>
+    Public Sub UnsymmetricLoadGivesTheEndShearsOfStatics()
+        Ui.Run(Sub()
+                   Dim f As frmMain = StartMain(DataFile("two_cases.xml"))
+                   f.btnCalc.PerformClick()
+                   Near(65.0, Math.Abs(dat_f1(0, 12)))
+                   Near(32.5, dat_f1(0, 13))
+                   Near(47.5, dat_f1(0, 14))
+                   Near(54.1667, dat_f1(1, 13))
+                   Near(25.8333, dat_f1(1, 14))
+                   f.Dispose()
+               End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Load terms (CL, CR, M0, QL, QR) and EI·δ of each kind of load on a 6 m span against the
-    ''' closed forms, and a cantilever's M and Q.
+    ''' closed forms (QL, QR the fixed-end shears), and a cantilever's M and Q.
     ''' </summary>
     <Fact>
     Public Sub LoadTermsAgreeWithMechanics()
@@ -114,10 +132,10 @@ Public Class LoadTests
                                End Sub
                    check(1, {10}, False, {30, 30, 45, 30, 30}, 168.75)
                    check(1, {10}, True, {60, 60, 90, 60, 60}, 337.5)
-                   check(2, {10, 2}, False, {80 / 9.0, 40 / 9.0, 10, 20 / 3.0, 10 / 3.0}, 38.333)
+                   check(2, {10, 2}, False, {80 / 9.0, 40 / 9.0, 10, 200 / 27.0, 70 / 27.0}, 38.333)
                    check(3, {10, 2}, False, {40 / 3.0, 40 / 3.0, 20, 10, 10}, 76.667)
-                   check(7, {10}, False, {12, 18, 22.5, 10, 20}, 84.375)
-                   check(9, {10, 0, 3}, False, {20.625, 9.375, 22.5, 22.5, 7.5}, 84.375)
+                   check(7, {10}, False, {12, 18, 22.5, 9, 21}, 84.375)
+                   check(9, {10, 0, 3}, False, {20.625, 9.375, 22.5, 24.375, 5.625}, 84.375)
 
                    f.TabStage.SelectedIndex = 0
                    f.cboStat.SelectedIndex = 1
