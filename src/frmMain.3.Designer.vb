@@ -227,7 +227,7 @@ Partial Class frmMain
         Me.txtDatiSt1.Name = "txtDatiSt1"
         Me.txtDatiSt1.Size = New System.Drawing.Size(52, 22)
         Me.txtDatiSt1.TabIndex = 93
-        Me.txtDatiSt1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDatiSt1.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label35
         '
@@ -248,7 +248,7 @@ Partial Class frmMain
         Me.txtDatiSt0.Name = "txtDatiSt0"
         Me.txtDatiSt0.Size = New System.Drawing.Size(52, 22)
         Me.txtDatiSt0.TabIndex = 91
-        Me.txtDatiSt0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDatiSt0.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label34
         '

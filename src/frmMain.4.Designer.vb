@@ -327,7 +327,7 @@ Partial Class frmMain
         Me.txtDati11.Name = "txtDati11"
         Me.txtDati11.Size = New System.Drawing.Size(44, 22)
         Me.txtDati11.TabIndex = 37
-        Me.txtDati11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati11.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label64
         '
@@ -347,7 +347,7 @@ Partial Class frmMain
         Me.txtDati10.Name = "txtDati10"
         Me.txtDati10.Size = New System.Drawing.Size(36, 22)
         Me.txtDati10.TabIndex = 36
-        Me.txtDati10.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati10.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati10.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label65
@@ -368,7 +368,7 @@ Partial Class frmMain
         Me.txtDati5.Name = "txtDati5"
         Me.txtDati5.Size = New System.Drawing.Size(44, 22)
         Me.txtDati5.TabIndex = 35
-        Me.txtDati5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati5.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label66
         '
@@ -388,7 +388,7 @@ Partial Class frmMain
         Me.txtDati4.Name = "txtDati4"
         Me.txtDati4.Size = New System.Drawing.Size(36, 22)
         Me.txtDati4.TabIndex = 34
-        Me.txtDati4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati4.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati4.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'Label67
@@ -409,7 +409,7 @@ Partial Class frmMain
         Me.txtDati9.Name = "txtDati9"
         Me.txtDati9.Size = New System.Drawing.Size(36, 22)
         Me.txtDati9.TabIndex = 21
-        Me.txtDati9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati9.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label68
         '
@@ -430,7 +430,7 @@ Partial Class frmMain
         Me.txtDati8.Name = "txtDati8"
         Me.txtDati8.Size = New System.Drawing.Size(36, 22)
         Me.txtDati8.TabIndex = 20
-        Me.txtDati8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati8.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label69
         '
@@ -451,7 +451,7 @@ Partial Class frmMain
         Me.txtDati7.Name = "txtDati7"
         Me.txtDati7.Size = New System.Drawing.Size(36, 22)
         Me.txtDati7.TabIndex = 19
-        Me.txtDati7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati7.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label70
         '
@@ -472,7 +472,7 @@ Partial Class frmMain
         Me.txtDati6.Name = "txtDati6"
         Me.txtDati6.Size = New System.Drawing.Size(36, 22)
         Me.txtDati6.TabIndex = 18
-        Me.txtDati6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati6.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label71
         '
@@ -493,7 +493,7 @@ Partial Class frmMain
         Me.txtDati3.Name = "txtDati3"
         Me.txtDati3.Size = New System.Drawing.Size(36, 22)
         Me.txtDati3.TabIndex = A_LBL_RESF
-        Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label72
         '
@@ -514,7 +514,7 @@ Partial Class frmMain
         Me.txtDati2.Name = "txtDati2"
         Me.txtDati2.Size = New System.Drawing.Size(36, 22)
         Me.txtDati2.TabIndex = 14
-        Me.txtDati2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati2.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label73
         '
@@ -535,7 +535,7 @@ Partial Class frmMain
         Me.txtDati1.Name = "txtDati1"
         Me.txtDati1.Size = New System.Drawing.Size(36, 22)
         Me.txtDati1.TabIndex = 13
-        Me.txtDati1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati1.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati12
         '
@@ -545,7 +545,7 @@ Partial Class frmMain
         Me.txtDati12.Name = "txtDati12"
         Me.txtDati12.Size = New System.Drawing.Size(36, 22)
         Me.txtDati12.TabIndex = 24
-        Me.txtDati12.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati12.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati0
         '
@@ -555,7 +555,7 @@ Partial Class frmMain
         Me.txtDati0.Name = "txtDati0"
         Me.txtDati0.Size = New System.Drawing.Size(36, 22)
         Me.txtDati0.TabIndex = 12
-        Me.txtDati0.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati0.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati13
         '
@@ -565,7 +565,7 @@ Partial Class frmMain
         Me.txtDati13.Name = "txtDati13"
         Me.txtDati13.Size = New System.Drawing.Size(36, 22)
         Me.txtDati13.TabIndex = 25
-        Me.txtDati13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati13.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati17
         '
@@ -575,7 +575,7 @@ Partial Class frmMain
         Me.txtDati17.Name = "txtDati17"
         Me.txtDati17.Size = New System.Drawing.Size(44, 22)
         Me.txtDati17.TabIndex = 39
-        Me.txtDati17.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati17.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati14
         '
@@ -585,7 +585,7 @@ Partial Class frmMain
         Me.txtDati14.Name = "txtDati14"
         Me.txtDati14.Size = New System.Drawing.Size(36, 22)
         Me.txtDati14.TabIndex = 26
-        Me.txtDati14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati14.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'txtDati16
         '
@@ -595,7 +595,7 @@ Partial Class frmMain
         Me.txtDati16.Name = "txtDati16"
         Me.txtDati16.Size = New System.Drawing.Size(36, 22)
         Me.txtDati16.TabIndex = 38
-        Me.txtDati16.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati16.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         Me.txtDati16.Value = New Decimal(New Integer() {2, 0, 0, 0})
         '
         'txtDati15
@@ -606,7 +606,7 @@ Partial Class frmMain
         Me.txtDati15.Name = "txtDati15"
         Me.txtDati15.Size = New System.Drawing.Size(36, 22)
         Me.txtDati15.TabIndex = 27
-        Me.txtDati15.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDati15.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'lblWarning
         '

@@ -499,6 +499,7 @@ Partial Public Class frmMain
             DataGridRes(i, 6) = "1/" & dat_f3(i, 4).ToString("#####0")
         Next
 
+        DataGridRes.Refresh()
         picMoment.Refresh()
 
     End Sub

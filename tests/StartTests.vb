@@ -58,9 +58,29 @@ Public Class StartTests
                End Sub)
     End Sub
 
-    Private Shared Function Ink(ByVal c As Control) As Integer
+    ''' <summary>計算 made while 計算結果 is shown puts its numbers on the screen at once.</summary>
+    <Fact>
+    Public Sub ResultsGridShowsTheCalculationAtOnce()
+        Ui.Run(Sub()
+                   Dim f As frmMain = StartMain(DataFile("two_cases.xml"))
+                   f.TabStage.SelectedIndex = 2
+                   Application.DoEvents()
+                   Dim empty As Integer = Ink(f.DataGridRes, True)
+                   f.btnCalc.PerformClick()
+                   Application.DoEvents()
+                   Assert.True(Ink(f.DataGridRes, True) > empty + 100)
+                   f.Dispose()
+               End Sub)
+    End Sub
+
+    ''' <summary>Dark pixels of the control as it paints itself, or as the screen shows it.</summary>
+    Private Shared Function Ink(ByVal c As Control, Optional ByVal shown As Boolean = False) As Integer
         Dim bmp As New Bitmap(c.Width, c.Height), n As Integer = 0
-        c.DrawToBitmap(bmp, New Rectangle(0, 0, c.Width, c.Height))
+        If shown Then
+            Graphics.FromImage(bmp).CopyFromScreen(c.PointToScreen(Point.Empty), Point.Empty, c.Size)
+        Else
+            c.DrawToBitmap(bmp, New Rectangle(0, 0, c.Width, c.Height))
+        End If
         For y As Integer = 0 To bmp.Height - 1
             For x As Integer = 0 To bmp.Width - 1
                 If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then n += 1
