@@ -354,10 +354,12 @@ Partial Public Class frmMain
             UpdateDataNum()
             SetStatus()
 
-            ' An XML file leaves CurPath and CurName unchanged.
+            ' A file read from XML has no path of its own to be saved to.
             If IsXml(temp) = False Then
                 CurPath = temp
                 CurName = Path.GetFileNameWithoutExtension(CurPath)
+            Else
+                CurPath = "" : CurName = ""
             End If
 
             SetTitleBar()

@@ -34,7 +34,7 @@ Partial Public Class frmMain
 
 		If IsXml(aPath) Then
 			j = XmlToData(aPath)
-			DataChanged = 0
+			If j > 0 Then DataChanged = 0
 			Return j
 		End If
 
@@ -589,7 +589,7 @@ Partial Public Class frmMain
 						Next
 					Next
 				Next
-				For i = 0 To dat_i0(0) - 1
+				For i = 0 To ir0(0) - 1
 					For k = 0 To 3
 						FilePut(2, myd(i, k))
 					Next
@@ -713,8 +713,13 @@ Partial Public Class frmMain
 					End If
 				End If
 			Loop
-			Counter = nRet
-			Call InitData(nRet)
+			' A file that gives no case leaves the cases, and the one on the screen, as they were.
+			If nRet > 0 Then
+				Counter = nRet
+				Call InitData(nRet)
+			Else
+				Call GetOneData(CurData - 1)
+			End If
 			Reader.Close()
 		Catch ex As Exception
 			nRet = 0

@@ -25,8 +25,9 @@ Namespace COMPONENT.RCS8.Common
             Return CInt(Math.Round(StrToFloat(s)))
         End Function
 
-        ''' <summary>n decimals; 0 gives as many as the value needs.</summary>
+        ''' <summary>n decimals; 0 gives as many as the value needs (a Single's value, as many as the Single needs).</summary>
         Public Function FloatToStr(ByVal v As Double, ByVal n As Integer) As String
+            If n = 0 And CDbl(CSng(v)) = v Then v = Double.Parse(CSng(v).ToString("R", CultureInfo.InvariantCulture), CultureInfo.InvariantCulture)
             If n = 0 Then Return v.ToString("0.##########", CultureInfo.InvariantCulture)
             Return v.ToString("F" & n, CultureInfo.InvariantCulture)
         End Function
@@ -72,9 +73,12 @@ Namespace COMPONENT.RCS8.Common
             Return 0
         End Function
 
-        ''' <summary>Copies src into dst; 1 when the value changed, 0 when not.</summary>
+        ''' <summary>
+        ''' Copies src into dst; 1 when the value changed, 0 when not. A value held as a Single (the
+        ''' old format) has not changed while src is the same Single.
+        ''' </summary>
         Public Function CompareFloat(ByRef dst As Double, ByVal src As Double) As Integer
-            If dst = src Then Return 0
+            If dst = src OrElse (CDbl(CSng(dst)) = dst AndAlso CSng(src) = CSng(dst)) Then Return 0
             dst = src
             Return 1
         End Function

@@ -105,6 +105,8 @@ Public Class CaseTests
                    Shows(f, "4 / 3", "A")
                    Assert.Equal(2, f.lvBeamData.Items.Count)
 
+                   ' Deleting from a stored case leaves the new case on the screen, ready for 確定.
+                   f.btnBefore.PerformClick()
                    OnDialog(Sub(d)
                                 AllControls(d).OfType(Of ListBox).First().SetSelected(1, True)
                                 OnDialog(Sub(m) Press(m, "OK"))
@@ -113,6 +115,8 @@ Public Class CaseTests
                    f.mnuDeleteData.PerformClick()
                    Assert.Equal("3 / 2", f.lblDataNum.Text)
                    Assert.Equal({"A", "C", "新しいデータ"}, f.cboTitle.Items.Cast(Of String).ToArray())
+                   Assert.True(f.btnPutData.Enabled And f.mnuPutData.Enabled)
+                   Assert.False(f.btnNext.Enabled)
 
                    OnDialog(Sub(d)
                                 AllControls(d).OfType(Of ListBox).First().SelectedIndex = 1

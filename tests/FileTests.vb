@@ -2,7 +2,7 @@
 <Collection("UI")>
 Public Class FileTests
 
-    ''' <summary>Two calculated cases: a continuous beam with a point load, and one with a cantilever end.</summary>
+    ''' <summary>Two calculated cases: a continuous beam with a point load, and one of three spans with a cantilever end.</summary>
     Private Shared Sub TwoCases(ByVal f As frmMain)
         EnterCase(f, "連続梁", 10, {6, 300, 600, 1}, {5, 300, 600, 1})
         SetSpanWeight(f, 0, 10)
@@ -11,13 +11,13 @@ Public Class FileTests
         f.btnCalc.PerformClick()
         f.btnPutData.PerformClick()
         f.cboCanti.SelectedIndex = 2
-        EnterCase(f, "片持梁付き", 8, {6, 300, 600, 1}, {2, 300, 500, 1})
+        EnterCase(f, "片持梁付き", 8, {6, 300, 600, 1}, {5, 300, 600, 1}, {2, 300, 500, 1})
         f.btnPutData.PerformClick()
     End Sub
 
     ''' <summary>What a case shows: title, beams, load, and its results.</summary>
     Private Shared Function Screen(ByVal f As frmMain) As String
-        Dim s As String = f.lblDataNum.Text & "|" & f.txtTitle.Text & "|" & f.cboCanti.SelectedIndex
+        Dim s As String = f.lblDataNum.Text & "|" & f.txtTitle.Text & "|" & f.cboCanti.SelectedIndex & "|" & f.txtAdd1.Text
         For Each li As ListViewItem In f.lvBeamData.Items
             s &= "|" & li.SubItems(1).Text & "," & li.SubItems(2).Text & "," & li.SubItems(3).Text
         Next
@@ -62,22 +62,34 @@ Public Class FileTests
                    f.btnNext.PerformClick()
                    If ext = ".xml" Then f.btnCalc.PerformClick()
                    Assert.Equal(second, Screen(f))
-                   f.Dispose()
+                   ' Nothing was changed, so quitting asks nothing.
+                   f.mnuExit.PerformClick()
+                   Assert.True(f.IsDisposed)
                End Sub)
     End Sub
 
     <Fact>
     Public Sub FileThatIsNotDataIsRefused()
-        Dim file As String = TempPath(".r117")
+        Dim file As String = TempPath(".r117"), broken As String = TempPath(".xml")
         IO.File.WriteAllText(file, "これはデータではありません")
+        IO.File.WriteAllText(broken, "<?xml version=""1.0"" encoding=""utf-8""?><連続梁の一連計算><Record><Name>途中")
         Dim said As String = ""
         Ui.Run(Sub()
                    Dim f As frmMain = StartMain(DataFile("two_cases.xml"))
+                   FileDialog(f.mnuName, TempPath(".r117"))
+                   Dim title As String = f.Text
                    FileDialog(f.mnuOpen, file, Sub(m)
                                                    said = MessageText(m)
                                                    Press(m, "OK")
                                                End Sub)
                    Assert.Equal("1 / 2", f.lblDataNum.Text)
+                   ' A broken XML file changes nothing: the file, its cases and the case on the screen stay.
+                   FileDialog(f.mnuOpen, broken)
+                   Assert.Equal(title, f.Text)
+                   f.btnCalc.PerformClick()
+                   Near(65.0, Math.Abs(dat_f1(0, 12)))
+                   f.btnNext.PerformClick()
+                   Assert.Equal("2 / 2", f.lblDataNum.Text)
                    f.Dispose()
                End Sub)
         Assert.Contains("データファイルではない", said)
