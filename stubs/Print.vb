@@ -59,20 +59,27 @@ Public Module PrintMod
     ''' Draws s with its top left at x, y (page units), or with its right end at x. The text is
     ''' drawn as outlines: Mono's GDI+ printer surface places DrawString text at coordinates taken
     ''' as points while it draws lines and paths in page units, so outlines stand where the lines
-    ''' do on a printed page, a preview and the screen alike.
+    ''' do on a printed page, a preview and the screen alike. The outlines are made at 100 times
+    ''' the size and scaled back by the world transform: libgdiplus also strokes a path that it
+    ''' fills under an identity world transform, which makes glyphs heavy, and an outline made at a
+    ''' few units' size is hinted to whole units.
     ''' </summary>
     Friend Sub DrawText(ByVal g As Graphics, ByVal s As String, ByVal fn As Font, ByVal x As Single, ByVal y As Single, Optional ByVal right As Boolean = False)
-        Dim em As Single = fn.SizeInPoints * UnitsPerPoint(g)
+        Dim em As Single = 100.0F * fn.SizeInPoints * UnitsPerPoint(g)
+        Dim state As Drawing2D.GraphicsState = g.Save()
+        g.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        g.ScaleTransform(0.01F, 0.01F)
         Using gp As New Drawing2D.GraphicsPath
             If right Then
                 Dim sf As New StringFormat(StringFormat.GenericTypographic)
                 sf.Alignment = StringAlignment.Far
-                gp.AddString(s, fn.FontFamily, fn.Style, em, New RectangleF(x - 10000.0F, y, 10000.0F, 2.0F * em), sf)
+                gp.AddString(s, fn.FontFamily, fn.Style, em, New RectangleF(100.0F * x - 1000000.0F, 100.0F * y, 1000000.0F, 2.0F * em), sf)
             Else
-                gp.AddString(s, fn.FontFamily, fn.Style, em, New PointF(x, y), StringFormat.GenericTypographic)
+                gp.AddString(s, fn.FontFamily, fn.Style, em, New PointF(100.0F * x, 100.0F * y), StringFormat.GenericTypographic)
             End If
             g.FillPath(Brushes.Black, gp)
         End Using
+        g.Restore(state)
     End Sub
 
     ''' <summary>The line height of fn on g, in page units.</summary>

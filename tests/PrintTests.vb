@@ -73,6 +73,32 @@ Public Class PrintTests
                End Sub)
     End Sub
 
+    ''' <summary>Printed text is of normal weight: it covers about as much as the same text drawn plainly.</summary>
+    <Fact>
+    Public Sub PrintedTextIsOfNormalWeight()
+        Dim fn As New Font(pr_font_name, pr_font_size2), text As String = "B mm D mm 断面 mm dt mm 0000"
+        Dim ink = Function(draw As Action(Of Graphics)) As Integer
+                      Dim bmp As New Bitmap(400, 40), n As Integer = 0
+                      Using g As Graphics = Graphics.FromImage(bmp)
+                          g.Clear(Color.White)
+                          draw(g)
+                      End Using
+                      For y As Integer = 0 To bmp.Height - 1
+                          For x As Integer = 0 To bmp.Width - 1
+                              If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then n += 1
+                          Next
+                      Next
+                      Return n
+                  End Function
+        Dim printed As Integer = ink(Sub(g)
+                                         cur_x = 0 : cur_y = 0 : pr_gap = 0
+                                         Print_1(g, fn, 0, 0, text)
+                                     End Sub)
+        Dim plain As Integer = ink(Sub(g) g.DrawString(text, fn, Brushes.Black, 0, 0))
+        ' The page's 8 pt is a little larger than the bitmap's, hence the quarter.
+        Assert.InRange(printed, plain / 2, plain * 5 / 4)
+    End Sub
+
     <Fact>
     Public Sub ChosenCasesAndThePrintStyleShapeThePrintout()
         Ui.Run(Sub()
