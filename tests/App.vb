@@ -64,6 +64,16 @@ Public Module Steps
         Assert.InRange(actual, expected - Math.Max(0.001, Math.Abs(expected) * 0.001), expected + Math.Max(0.001, Math.Abs(expected) * 0.001))
     End Sub
 
+    Public Function DarkPixels(ByVal bmp As Bitmap) As Integer
+        Dim n As Integer = 0
+        For y As Integer = 0 To bmp.Height - 1
+            For x As Integer = 0 To bmp.Width - 1
+                If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then n += 1
+            Next
+        Next
+        Return n
+    End Function
+
     Public Function Find(Of T As Control)(ByVal parent As Control, ByVal name As String) As T
         Return CType(parent.Controls.Find(name, True)(0), T)
     End Function

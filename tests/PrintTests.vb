@@ -78,17 +78,12 @@ Public Class PrintTests
     Public Sub PrintedTextIsOfNormalWeight()
         Dim fn As New Font(pr_font_name, pr_font_size2), text As String = "B mm D mm 断面 mm dt mm 0000"
         Dim ink = Function(draw As Action(Of Graphics)) As Integer
-                      Dim bmp As New Bitmap(400, 40), n As Integer = 0
+                      Dim bmp As New Bitmap(400, 40)
                       Using g As Graphics = Graphics.FromImage(bmp)
                           g.Clear(Color.White)
                           draw(g)
                       End Using
-                      For y As Integer = 0 To bmp.Height - 1
-                          For x As Integer = 0 To bmp.Width - 1
-                              If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then n += 1
-                          Next
-                      Next
-                      Return n
+                      Return DarkPixels(bmp)
                   End Function
         Dim printed As Integer = ink(Sub(g)
                                          cur_x = 0 : cur_y = 0 : pr_gap = 0

@@ -75,18 +75,13 @@ Public Class StartTests
 
     ''' <summary>Dark pixels of the control as it paints itself, or as the screen shows it.</summary>
     Private Shared Function Ink(ByVal c As Control, Optional ByVal shown As Boolean = False) As Integer
-        Dim bmp As New Bitmap(c.Width, c.Height), n As Integer = 0
+        Dim bmp As New Bitmap(c.Width, c.Height)
         If shown Then
             Graphics.FromImage(bmp).CopyFromScreen(c.PointToScreen(Point.Empty), Point.Empty, c.Size)
         Else
             c.DrawToBitmap(bmp, New Rectangle(0, 0, c.Width, c.Height))
         End If
-        For y As Integer = 0 To bmp.Height - 1
-            For x As Integer = 0 To bmp.Width - 1
-                If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then n += 1
-            Next
-        Next
-        Return n
+        Return DarkPixels(bmp)
     End Function
 
     <Fact>
