@@ -29,7 +29,7 @@ Partial Public Class frmMain
         txtAxis(10) = txtAxis10
 
         Dim i As Integer
-        For i = 0 To 2
+        For i = 0 To 3
             cboBarMat1.Items.Add(bar_m_c(i))
             cboBarMat2.Items.Add(bar_m_c(i))
         Next

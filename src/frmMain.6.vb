@@ -589,11 +589,14 @@ Partial Public Class frmMain
 						Next
 					Next
 				Next
-				For i = 0 To ir0(0) - 1
-					For k = 0 To 3
-						FilePut(2, myd(i, k))
+				' OldFileToData reads this block only when the deflection flag ir0(17) is nonzero.
+				If ir0(17) > 0 Then
+					For i = 0 To ir0(0) - 1
+						For k = 0 To 3
+							FilePut(2, myd(i, k))
+						Next
 					Next
-				Next
+				End If
 				FilePut(2, ir0(18))
 				FilePut(2, ir0(19))
 				FilePut(2, eu(1))
@@ -621,7 +624,7 @@ Partial Public Class frmMain
 			FileClose(1)
 			Return 1
 		Catch
-			FileClose(1)
+			FileClose(1, 2)
 			ShowError(8)
 			Return 0
 		End Try
@@ -673,6 +676,7 @@ Partial Public Class frmMain
 			Return 1
 
 		Catch ex As Exception
+			If Not FS Is Nothing Then FS.Close()
 			ShowError(8)
 			Return 0
 		End Try
@@ -722,6 +726,7 @@ Partial Public Class frmMain
 			End If
 			Reader.Close()
 		Catch ex As Exception
+			If Not Reader Is Nothing Then Reader.Close()
 			nRet = 0
 			ShowError(1)
 		End Try

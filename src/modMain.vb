@@ -1308,7 +1308,6 @@ Module modMain
             center_max = 100 : lin_y = 20.0 : lin_x = 40.0
         End If
 
-        pr_gap = 0
         pr_scale_x = 23.0 * chrx / 160.0
         pr_scale_y = pr_scale_x
 
@@ -1665,6 +1664,8 @@ Module modMain
             End If
         Catch ex As Exception
             Return
+        Finally
+            p.Dispose()
         End Try
 
     End Sub
@@ -2142,13 +2143,13 @@ Module modMain
                         Case "コンクリート材料"
                             SetConcreteData(val, dat_i0(5), dat_f0(4))
                         Case "主筋材料"
-                            For i = 0 To 2
+                            For i = 0 To 3
                                 If val = bar_m_c(i) Then
                                     dat_i0(6) = i
                                 End If
                             Next i
                         Case "スタラップ筋材料"
-                            For i = 0 To 2
+                            For i = 0 To 3
                                 If val = bar_m_c(i) Then
                                     dat_i0(8) = i
                                 End If

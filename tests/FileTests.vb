@@ -8,6 +8,9 @@ Public Class FileTests
         SetSpanWeight(f, 0, 10)
         EditLoad(f, 0, 2, {20, 2}, "設備")
         f.TabStage.SelectedIndex = 0
+        ' The fourth grade of bar, SD490, for the main bars and the stirrups.
+        f.cboBarMat1.SelectedIndex = 3
+        f.cboBarMat2.SelectedIndex = 3
         f.btnCalc.PerformClick()
         f.btnPutData.PerformClick()
         f.cboCanti.SelectedIndex = 2
@@ -17,7 +20,8 @@ Public Class FileTests
 
     ''' <summary>What a case shows: title, beams, load, and its results.</summary>
     Private Shared Function Screen(ByVal f As frmMain) As String
-        Dim s As String = f.lblDataNum.Text & "|" & f.txtTitle.Text & "|" & f.cboCanti.SelectedIndex & "|" & f.txtAdd1.Text
+        Dim s As String = f.lblDataNum.Text & "|" & f.txtTitle.Text & "|" & f.cboCanti.SelectedIndex & "|" & f.txtAdd1.Text _
+            & "|" & f.cboBarMat1.Text & "|" & f.cboBarMat2.Text
         For Each li As ListViewItem In f.lvBeamData.Items
             s &= "|" & li.SubItems(1).Text & "," & li.SubItems(2).Text & "," & li.SubItems(3).Text
         Next
@@ -65,6 +69,24 @@ Public Class FileTests
                    ' Nothing was changed, so quitting asks nothing.
                    f.mnuExit.PerformClick()
                    Assert.True(f.IsDisposed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OldFormatCaseWithNoDeflectionFactorKeepsWhatFollows()
+        Dim file As String = TempPath(".r117")
+        Ui.Run(Sub()
+                   Dim f As frmMain = StartMain(DataFile("two_cases.xml"))
+                   f.txtTawami.Text = "0"
+                   f.txtAdd1.Text = "2.5"
+                   FileDialog(f.mnuNameOld, file)
+                   OnDialog(Sub(m) Press(m, "No"))
+                   FileDialog(f.btnOpen, file)
+                   ' A zero factor is read back as 1; the fields after it stay in place.
+                   Assert.Equal("1|2.5", f.txtTawami.Text & "|" & f.txtAdd1.Text)
+                   SetSpanWeight(f, 0, 10)
+                   Assert.Equal("設備", f.lblName0.Text)
+                   f.Dispose()
                End Sub)
     End Sub
 
