@@ -18,7 +18,7 @@ Public Class FileTests
         f.btnPutData.PerformClick()
     End Sub
 
-    ''' <summary>What a case shows: title, beams, load, and its results.</summary>
+    ''' <summary>What a case shows: title, bar grades, beams, load, and its results.</summary>
     Private Shared Function Screen(ByVal f As frmMain) As String
         Dim s As String = f.lblDataNum.Text & "|" & f.txtTitle.Text & "|" & f.cboCanti.SelectedIndex & "|" & f.txtAdd1.Text _
             & "|" & f.cboBarMat1.Text & "|" & f.cboBarMat2.Text
