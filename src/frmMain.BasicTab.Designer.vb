@@ -866,7 +866,7 @@ Partial Class frmMain
         Me.Label8.Location = New System.Drawing.Point(16, 204)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(13, 13)
-        Me.Label8.TabIndex = A_LBL_RESF
+        Me.Label8.TabIndex = 15
         Me.Label8.Text = "4"
         '
         'Label7
@@ -970,7 +970,7 @@ Partial Class frmMain
         Me.Label52.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Label52.Location = New System.Drawing.Point(252, 230)
         Me.Label52.Name = "Label52"
-        Me.Label52.Size = New System.Drawing.Size(A_LBL_RESF, 14)
+        Me.Label52.Size = New System.Drawing.Size(15, 14)
         Me.Label52.TabIndex = 38
         Me.Label52.Text = "D"
         '

@@ -51,7 +51,7 @@ Partial Public Class frmMain
 	Private radPos2(9) As RadioButton
 	Private lblAxis1(10) As Label
 	Private lblAxis2(10) As Label
-	Private lblResf(15) As Label
+	Private lblResf(A_LBL_RESF) As Label
 	Private txtDati(17) As NumericUpDown
 
 	Private picLoad(4) As PictureBox

@@ -999,7 +999,7 @@ Partial Class frmMain
         Me.lblInp10_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp10_1.Name = "lblInp10_1"
         Me.lblInp10_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp10_1.TabIndex = A_LBL_RESF
+        Me.lblInp10_1.TabIndex = 15
         Me.lblInp10_1.Text = "11"
         '
         'lblInp10_0

@@ -46,7 +46,7 @@ Partial Public Class frmMain
 
 			' Container layout: two more header Shorts are skipped, then each record holds its
 			' span count followed by one OneData sized for it.
-			If gpstring = GetDataID(1, 17) Then
+			If gpstring = GetDataID(JOB_ID1, JOB_ID2) Then
 				FileGet(1, gpstring)
 				FileGet(1, gpstring)
 				'*
@@ -82,7 +82,7 @@ Partial Public Class frmMain
 					Return 0
 				End If
 
-			ElseIf gpstring = GetDataID(1, 17) + 100 Then	'v8w17
+			ElseIf gpstring = GetDataID(JOB_ID1, JOB_ID2) + 100 Then	'v8w17
 				FileClose(1)
 				If NewFileToData(aPath) > 0 Then
 					DataChanged = 0
@@ -146,11 +146,11 @@ Partial Public Class frmMain
 				For i = 0 To 11
 					FileGet(1, rcstring)
 					If i = 1 Then
-						' Unpacks 1000*d16 + 100*RESF + 10*d13 + d1. For example 1213 gives
-						' dat_i0(1)=3, dat_i0(13)=1, RESF=2 and dat_i0(16)=1.
+						' Unpacks 1000*d16 + 100*d15 + 10*d13 + d1. For example 1213 gives
+						' dat_i0(1)=3, dat_i0(13)=1, dat_i0(15)=2 and dat_i0(16)=1.
 						dat_i0(i) = rcstring Mod 10
 						dat_i0(13) = (rcstring Mod 100) \ 10
-						dat_i0(A_LBL_RESF) = (rcstring \ 100) Mod 10
+						dat_i0(15) = (rcstring \ 100) Mod 10
 						dat_i0(16) = rcstring \ 1000
 					ElseIf i = 2 Then
 						dat_i0(i) = rcstring Mod 10
@@ -330,9 +330,7 @@ Partial Public Class frmMain
 				For i = 0 To 11
 					dat_fr1(i) = br.ReadDouble
 				Next
-				' A_LBL_RESF doubles as the count of 15 values here and as an index below.
-				' Changing it changes the file layout.
-				For i = 0 To A_LBL_RESF - 1
+				For i = 0 To 14
 					dat_fr2(i) = br.ReadDouble
 				Next
 				For i = 0 To 35
@@ -395,7 +393,7 @@ Partial Public Class frmMain
 				dat_i1(0, 20) = dat_ir2(12)
 				dat_i1(0, 21) = dat_ir2(13)
 				dat_i1(0, 22) = dat_ir2(14)
-				dat_i1(0, 23) = dat_ir2(A_LBL_RESF)
+				dat_i1(0, 23) = dat_ir2(15)
 
 				For k = 0 To 2
 					dat_i1(0, 27 + k) = dat_ir0(k)
@@ -460,7 +458,7 @@ Partial Public Class frmMain
 		nul = 10
 		Dim ir0(19) As Short
 		Dim ir1(9, 26) As Short
-		rStr = GetTempFile(1, 17)
+		rStr = GetTempFile(JOB_ID1, JOB_ID2)
 		For i = 0 To 19
 			ir0(i) = 0
 		Next
@@ -550,10 +548,10 @@ Partial Public Class frmMain
 				FileOpen(2, rStr, OpenMode.Binary, OpenAccess.Write)
 				For i = 0 To 11
 					If i = 1 Then
-						' Packs four digits into one Short, e.g. ir0(16)=1, RESF=2, ir0(13)=1,
+						' Packs four digits into one Short, e.g. ir0(16)=1, ir0(15)=2, ir0(13)=1,
 						' ir0(1)=3 gives 1213. OldFileToData splits them back, so each part must
 						' stay within 0..9.
-						rcs = 1000 * ir0(16) + 100 * ir0(A_LBL_RESF) + 10 * ir0(13) + ir0(1)
+						rcs = 1000 * ir0(16) + 100 * ir0(15) + 10 * ir0(13) + ir0(1)
 					ElseIf i = 2 Then
 						rcs = 10 * ir0(14) + ir0(2)
 					ElseIf i = 4 Then

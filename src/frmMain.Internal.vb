@@ -23,7 +23,7 @@ Partial Public Class frmMain
             cboMethod.SelectedIndex = dat_i0(1)
             cboStat.SelectedIndex = dat_i0(13)
             'fixed bug No.6 
-            cboCanti.SelectedIndex = dat_i0(A_LBL_RESF)
+            cboCanti.SelectedIndex = dat_i0(15)
 
             txtDatf00.Text = FloatToStr(dat_f0(0), 0)
             txtDatf01.Text = FloatToStr(dat_f0(1), 0)
@@ -505,8 +505,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowMembResult()
-        Dim resf(15) As String
-        Dim bFlagRes(15) As Integer
+        Dim resf(A_LBL_RESF) As String
+        Dim bFlagRes(A_LBL_RESF) As Integer
         Dim i, j As Integer
         Dim sTemp As String
 
@@ -607,9 +607,9 @@ Partial Public Class frmMain
 
     Private Sub SetTitleBar()
         If CurName = "" Then
-            Me.Text = "無題 - 小梁の設計"
+            Me.Text = "無題 - " & JOB_NAME
         Else
-            Me.Text = CurName & " - 小梁の設計"
+            Me.Text = CurName & " - " & JOB_NAME
         End If
     End Sub
 
@@ -969,7 +969,7 @@ Partial Public Class frmMain
             len = UBound(Data)
             FilePut(1, len)
 
-            len = GetDataID(1, 17)
+            len = GetDataID(JOB_ID1, JOB_ID2)
             FilePut(1, len)
 
             ' Two zero Shorts complete a header of four Shorts.

@@ -221,7 +221,7 @@ Partial Public Class frmMain
         Me.lblAxis14.Location = New System.Drawing.Point(236, 28)
         Me.lblAxis14.Name = "lblAxis14"
         Me.lblAxis14.Size = New System.Drawing.Size(36, 16)
-        Me.lblAxis14.TabIndex = A_LBL_RESF
+        Me.lblAxis14.TabIndex = 15
         Me.lblAxis14.Text = "Label50"
         '
         'lblAxis13
@@ -1024,7 +1024,7 @@ Partial Public Class frmMain
         Me.LabelKentei.Location = New System.Drawing.Point(8, 88)
         Me.LabelKentei.Name = "LabelKentei"
         Me.LabelKentei.Size = New System.Drawing.Size(41, 12)
-        Me.LabelKentei.TabIndex = A_LBL_RESF
+        Me.LabelKentei.TabIndex = 15
         Me.LabelKentei.Text = "検定比"
         '
         'LabelBD

@@ -139,7 +139,7 @@ Partial Public Class frmMain
         Me.lblInp14_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp14_1.Name = "lblInp14_1"
         Me.lblInp14_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp14_1.TabIndex = A_LBL_RESF
+        Me.lblInp14_1.TabIndex = 15
         Me.lblInp14_1.Text = "11"
         '
         'lblInp14_0
@@ -351,7 +351,7 @@ Partial Public Class frmMain
         Me.lblInp13_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp13_1.Name = "lblInp13_1"
         Me.lblInp13_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp13_1.TabIndex = A_LBL_RESF
+        Me.lblInp13_1.TabIndex = 15
         Me.lblInp13_1.Text = "11"
         '
         'lblInp13_0
@@ -563,7 +563,7 @@ Partial Public Class frmMain
         Me.lblInp12_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp12_1.Name = "lblInp12_1"
         Me.lblInp12_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp12_1.TabIndex = A_LBL_RESF
+        Me.lblInp12_1.TabIndex = 15
         Me.lblInp12_1.Text = "11"
         '
         'lblInp12_0
@@ -775,7 +775,7 @@ Partial Public Class frmMain
         Me.lblInp11_1.Location = New System.Drawing.Point(112, 44)
         Me.lblInp11_1.Name = "lblInp11_1"
         Me.lblInp11_1.Size = New System.Drawing.Size(21, 13)
-        Me.lblInp11_1.TabIndex = A_LBL_RESF
+        Me.lblInp11_1.TabIndex = 15
         Me.lblInp11_1.Text = "11"
         '
         'lblInp11_0
@@ -805,7 +805,7 @@ Partial Public Class frmMain
         Me.Label5.Location = New System.Drawing.Point(292, 64)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(81, 12)
-        Me.Label5.TabIndex = A_LBL_RESF
+        Me.Label5.TabIndex = 15
         Me.Label5.Text = "荷重形の編集"
         '
         'Label13

@@ -155,7 +155,7 @@ Partial Class frmMain
         Me.lblAxis24.Location = New System.Drawing.Point(236, 28)
         Me.lblAxis24.Name = "lblAxis24"
         Me.lblAxis24.Size = New System.Drawing.Size(36, 16)
-        Me.lblAxis24.TabIndex = A_LBL_RESF
+        Me.lblAxis24.TabIndex = 15
         Me.lblAxis24.Text = "Label50"
         '
         'lblAxis23
@@ -492,7 +492,7 @@ Partial Class frmMain
         Me.txtDati3.Maximum = New Decimal(New Integer() {99, 0, 0, 0})
         Me.txtDati3.Name = "txtDati3"
         Me.txtDati3.Size = New System.Drawing.Size(36, 22)
-        Me.txtDati3.TabIndex = A_LBL_RESF
+        Me.txtDati3.TabIndex = 15
         Me.txtDati3.TextAlign = System.Windows.Forms.HorizontalAlignment.Left
         '
         'Label72

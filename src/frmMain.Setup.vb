@@ -149,10 +149,7 @@ Partial Public Class frmMain
         txtDati(12) = txtDati12
         txtDati(13) = txtDati13
         txtDati(14) = txtDati14
-        ' This slot is filled through A_LBL_RESF inside a run of literal indices, so the 0 to 17
-        ' sequence has no gap only while A_LBL_RESF is 15. InitControl reads every slot from 0 to
-        ' 17, so any gap would surface there.
-        txtDati(A_LBL_RESF) = txtDati15
+        txtDati(15) = txtDati15
         txtDati(16) = txtDati16
         txtDati(17) = txtDati17
 
@@ -193,9 +190,7 @@ Partial Public Class frmMain
         lblResf(12) = lblResf12
         lblResf(13) = lblResf13
         lblResf(14) = lblResf14
-        ' The same rule applies here: A_LBL_RESF must follow 14 for every lblResf slot that
-        ' InitControl clears to be set.
-        lblResf(A_LBL_RESF) = lblResf15
+        lblResf(15) = lblResf15
 
         ' The leading "初期値" entry shifts every bar size down by one list index. ControlToData
         ' undoes this shift.
@@ -287,13 +282,13 @@ Partial Public Class frmMain
         Dim myView As DataView = myCM.List
         myView.AllowNew = False
 
-        OpenFileDialog1.Filter = GetFilter("小梁の設計", 1, 17)
-        SaveFileDialog1.Filter = GetFilter("小梁の設計", 1, 17)
+        OpenFileDialog1.Filter = GetFilter(JOB_NAME, JOB_ID1, JOB_ID2)
+        SaveFileDialog1.Filter = GetFilter(JOB_NAME, JOB_ID1, JOB_ID2)
 
-        pr_caption = "小梁の設計"
+        pr_caption = JOB_NAME
         PanelResult.BackColor = GetBackColor()
         pr_xw = 80
-        pr_yw = A_LBL_RESF          '2008.3.13
+        pr_yw = 15          '2008.3.13
 
         SetCmqDef(load_def, dis_inp1, dis_inp2, cmq_list)
 
@@ -365,7 +360,7 @@ Partial Public Class frmMain
             SetTitleBar()
 
             '2008.3.20
-            pr_caption = "小梁の設計"
+            pr_caption = JOB_NAME
 
             ' After the reset the first loaded design is selected, not the TITLE_NEW entry
             ' chosen above.
@@ -520,25 +515,25 @@ Partial Public Class frmMain
 
             dat_i0(13) = cboStat.SelectedIndex
             If dat_i0(13) = 0 Then
-                ' dat_i0(A_LBL_RESF) takes the cboCanti choice only when dat_i0(13) is 0.
+                ' dat_i0(15) takes the cboCanti choice only when dat_i0(13) is 0.
                 ' Otherwise it is forced to 0.
-                dat_i0(A_LBL_RESF) = cboCanti.SelectedIndex
+                dat_i0(15) = cboCanti.SelectedIndex
             Else
-                dat_i0(A_LBL_RESF) = 0
+                dat_i0(15) = 0
             End If
 
             For j = 0 To 3
                 dat_f0(j) = 0
             Next
-            ' Values are read only when dat_i0(13) is 0. Then dat_i0(A_LBL_RESF) = 0 reads all
+            ' Values are read only when dat_i0(13) is 0. Then dat_i0(15) = 0 reads all
             ' four, 1 reads only 1 and 3, and 2 reads only 0 and 2. Fields that are not read stay
             ' 0.
             If dat_i0(13) = 0 Then
-                If dat_i0(A_LBL_RESF) = 0 Or dat_i0(A_LBL_RESF) = 2 Then
+                If dat_i0(15) = 0 Or dat_i0(15) = 2 Then
                     dat_f0(0) = StrToFloat(txtDatf00.Text)
                     dat_f0(2) = StrToFloat(txtDatf02.Text)
                 End If
-                If dat_i0(A_LBL_RESF) = 0 Or dat_i0(A_LBL_RESF) = 1 Then
+                If dat_i0(15) = 0 Or dat_i0(15) = 1 Then
                     dat_f0(1) = StrToFloat(txtDatf01.Text)
                     dat_f0(3) = StrToFloat(txtDatf03.Text)
                 End If

@@ -9,16 +9,11 @@ Module modMain
 
     Public Const JOB_NAME As String = "小梁の設計"
     Public Const JOB_ID1 As Integer = 1
-    ''' <summary>
-    ''' JOB_ID2 is also used as index 17 into dat_i0 and dat_i1, where it holds the deflection
-    ''' factor and the stirrup size. Changing the value moves that data.
-    ''' </summary>
     Public Const JOB_ID2 As Integer = 17
     Public Const MAX_LOAD As Integer = 4
     Public Const MAX_CMQ_TYPE As Integer = 20
     ''' <summary>
-    ''' MAX_CMQ_NORMAL is also the dat_i0 index of the maximum-moment switch. Load types 1-16 are
-    ''' for ordinary spans and types above 16 for cantilevers.
+    ''' Load types 1-16 are for ordinary spans and types above 16 for cantilevers.
     ''' </summary>
     Public Const MAX_CMQ_NORMAL As Integer = 16
     Public Const MAX_SPAN As Integer = 9
@@ -135,7 +130,7 @@ Module modMain
         End If
         If err_num > 0 Then Exit Function
 
-        If dat_i0(JOB_ID2) < 1 Then
+        If dat_i0(17) < 1 Then
             err_num = 6
         ElseIf dat_f0(6) < 0.001 Then
             err_num = 7
@@ -226,7 +221,7 @@ Module modMain
         divmoment_flag = 0
         ' The moment search along the span runs only for ordinary spans longer than 10 steps and
         ' when the maximum-moment option is on.
-        If m_div > 10 And flg = 0 And dat_i0(MAX_CMQ_NORMAL) = 1 Then
+        If m_div > 10 And flg = 0 And dat_i0(16) = 1 Then
             divmoment_flag = 1
         End If
 
@@ -368,7 +363,7 @@ Module modMain
 
         ' The deflection factor is forced to at least 1, so a zero read from a file cannot cancel
         ' the deflection.
-        fup = dat_i0(JOB_ID2)
+        fup = dat_i0(17)
         If fup < 1 Then fup = 1
 
         et = 10000.0 * dat_f0(6)
@@ -450,7 +445,7 @@ Module modMain
         Dim n As Integer, work_b As Double, work_c As Double, work_s As Double
 
         n = dat_i0(0)
-        For k = 0 To A_DATF0
+        For k = 0 To 11
             kei(k) = 0.0
             For i = 0 To 1
                 kei1(k, i) = 0.0
@@ -672,10 +667,10 @@ Module modMain
         Else
             n_bar = dat_i1(n, 4)
         End If
-        If dat_i1(n, JOB_ID2) < 0 Then
+        If dat_i1(n, 17) < 0 Then
             t_bar = dat_i0(9)
         Else
-            t_bar = dat_i1(n, JOB_ID2)
+            t_bar = dat_i1(n, 17)
         End If
         '断面の上下端筋をコピー
         For i = 0 To 2
@@ -1187,7 +1182,7 @@ Module modMain
             dmy &= "RC規準による略算"
         End If
         dmy &= ", M0の値："
-        If dat_i0(MAX_CMQ_NORMAL) = 0 Then
+        If dat_i0(16) = 0 Then
             dmy &= "中央モーメント"
         Else
             dmy &= "最大モーメント"
@@ -1206,7 +1201,7 @@ Module modMain
             Print_1(g, fn, Inc(y1), 2.0, dmy)
         End If
 
-        dmy = "変形増大係数： " & dat_i0(JOB_ID2)
+        dmy = "変形増大係数： " & dat_i0(17)
         dmy &= ", ヤング係数：" & dat_f0(6).ToString("##0.00") & " x 10000N/mm2"
         Print_1(g, fn, Inc(y1), 2.0, dmy)
         If dat_i0(2) = 0 Then
@@ -1380,7 +1375,7 @@ Module modMain
                 End If
             Next k
             For k = 0 To n_span
-                Print_1(g, fn, 11.5, A_DATF0 + k * sp, axis(k))
+                Print_1(g, fn, 11.5, 11 + k * sp, axis(k))
             Next k
             cur_y += 12 * line_h
         Else
@@ -1474,25 +1469,24 @@ Module modMain
         Print_3(g, fn, 2.0, top + 2, axis(m) & "端", top + 14, "中 央", top + 24, axis(m + 1) & "端")
         buf = dat_f1(m, 1).ToString("###0") & " x " & dat_f1(m, 2).ToString("###0")
         Print_1(g, fn, 3.0, top + 4, "B x D = " & buf)
-        tw = dat_i1(m, 4) : dt = dat_i1(m, JOB_ID2)
+        tw = dat_i1(m, 4) : dt = dat_i1(m, 17)
         If tw < 0 Then tw = dat_i0(7)
         If dt < 0 Then dt = dat_i0(9)
 
         For j = 0 To 2
-            ' A_DATF0 serves here only as the column step between the three sections.
-            Print_1(g, fn, 4.0, top + 5 + A_DATF0 * j, Form_50(dat_f1(m, 15 + j), 0))
+            Print_1(g, fn, 4.0, top + 5 + 11 * j, Form_50(dat_f1(m, 15 + j), 0))
             For i = 0 To 1
                 buf = dat_i1(m, 5 + 4 * j + 2 * i)
                 If dat_i1(m, 5 + 2 * i + 4 * j + 1) > 0 Then
                     buf &= "/" & dat_i1(m, 5 + 2 * i + 4 * j + 1)
                 End If
                 buf &= "-" & bar_d_c(tw)
-                Print_1(g, fn, 5.0 + i, top + A_DATF0 * j, AddSpace(buf, 10))
+                Print_1(g, fn, 5.0 + i, top + 11 * j, AddSpace(buf, 10))
             Next i
             '引張鉄筋量及び検定比
             yt = 100.0 * dat_f1(m, 26 + j)
             buf = yt.ToString("0.00")
-            Print_1(g, fn, 7.0, top + 6 + A_DATF0 * j, buf)
+            Print_1(g, fn, 7.0, top + 6 + 11 * j, buf)
             buf = Form_50(Math.Abs(dat_f1(m, 10 + j)), 0)
             Dim wjudge As String
             If dat_f1(m, 18 + j) < 10.0 Then
@@ -1501,19 +1495,19 @@ Module modMain
                 wjudge = "9.99"
             End If
             If buf <> "" Then buf &= "(" & wjudge & ")"
-            Print_1(g, fn, 8.0, top + A_DATF0 * j, buf)
+            Print_1(g, fn, 8.0, top + 11 * j, buf)
             'Mcr
             wjudge = ""
             If dat_i0(4) = 0 Then
                 wjudge = Form_60(dat_f1(m, 23 + j), 0)
             End If
-            Print_1(g, fn, 9.0, top + A_DATF0 * j - 1, wjudge)
+            Print_1(g, fn, 9.0, top + 11 * j - 1, wjudge)
             buf = dat_i1(m, 18 + 2 * j) & "-" & bar_d_c(dt) & "@" & dat_i1(m, 19 + 2 * j)
-            Print_1(g, fn, 10.0, top + A_DATF0 * j + 1, AddSpace(buf, 10))
+            Print_1(g, fn, 10.0, top + 11 * j + 1, AddSpace(buf, 10))
             yt = 100.0 * dat_f1(m, 32 + j)
             wjudge = yt.ToString("0.00")
             buf = "(" & wjudge & ")"
-            Print_1(g, fn, 11.0, top + 5 + A_DATF0 * j, buf)
+            Print_1(g, fn, 11.0, top + 5 + 11 * j, buf)
             If j <> 1 Then
                 ' `/` is floating division, so j = 0 and j = 2 give columns 13/14 and 21/22. j = 1
                 ' never reaches here.
@@ -1524,8 +1518,8 @@ Module modMain
                     wjudge = "9.99"
                 End If
                 If buf <> "" Then buf &= "(" & wjudge & ")"
-                Print_1(g, fn, 12.0, top + A_DATF0 * j, buf)
-                Print_1(g, fn, 13.0, top + 5 + A_DATF0 * j, Form_22(dat_f1(m, 29 + j)))
+                Print_1(g, fn, 12.0, top + 11 * j, buf)
+                Print_1(g, fn, 13.0, top + 5 + 11 * j, Form_22(dat_f1(m, 29 + j)))
             End If
         Next j
 
@@ -1816,7 +1810,7 @@ Module modMain
         End If
         stxt = MakeStrProp("ID", dat_i0(1))
         PutElement(sw, "方法", stxt, sx, 2, 0)
-        PutElement(sw, "変位の割増率", "", dat_i0(JOB_ID2), 2, 0)
+        PutElement(sw, "変位の割増率", "", dat_i0(17), 2, 0)
         PutElement(sw, "E", "", dat_f0(6).ToString("###0.00"), 2, 0)
 
         If dat_i0(1) = 0 Then
@@ -1925,7 +1919,7 @@ Module modMain
                     PutElement(sw, "Mcr", "", Math.Abs(dat_f1(n, 23 + i)).ToString("#####0"), 4, 0)
 
                     sx = dat_i1(n, 18 + 2 * i)
-                    wd = dat_i1(n, JOB_ID2)
+                    wd = dat_i1(n, 17)
                     If wd < 0 Then wd = dat_i0(9)
                     sx &= "-" & bar_d_c(wd) & "@" & dat_i1(n, 19 + 2 * i)
                     PutElement(sw, "ST", "", sx, 4, 0)
@@ -2088,7 +2082,7 @@ Module modMain
                     Dim val As String = reader.Value()
                     Select Case ctag
                         Case "変位の割増率"
-                            dat_i0(JOB_ID2) = StrToInt(val)
+                            dat_i0(17) = StrToInt(val)
                         Case "E"
                             dat_f0(6) = StrToFloat(val)
                         Case "左固定度"
@@ -2159,25 +2153,25 @@ Module modMain
                                 ' The outputs go to the count, the second-layer count and the
                                 ' span's main bar size column, mirroring the "n/m-Dxx" text that
                                 ' WriteXml4 writes.
-                                SetBarData1(val, bar_d_c, A_DATF0, wn, ns, orient)
+                                SetBarData1(val, bar_d_c, 11, wn, ns, orient)
                                 dat_i1(wid - 1, 5 + 4 * np) = wn
                                 dat_i1(wid - 1, 6 + 4 * np) = ns
                                 dat_i1(wid - 1, 4) = orient
                             End If
                         Case "下端配筋"
                             If np <> -1 Then
-                                SetBarData1(val, bar_d_c, A_DATF0, wn, ns, orient)
+                                SetBarData1(val, bar_d_c, 11, wn, ns, orient)
                                 dat_i1(wid - 1, 7 + 4 * np) = wn
                                 dat_i1(wid - 1, 8 + 4 * np) = ns
                                 dat_i1(wid - 1, 4) = orient
                             End If
                         Case "ST"
                             If np <> -1 Then
-                                SetBarData2(val, bar_d_c, A_DATF0, wn, ns, orient)
+                                SetBarData2(val, bar_d_c, 11, wn, ns, orient)
                                 dat_i1(wid - 1, 18 + 2 * np) = wn
                                 ' The stirrup size is one column per span, so the last Place read
                                 ' sets it for all three sections.
-                                dat_i1(wid - 1, JOB_ID2) = ns
+                                dat_i1(wid - 1, 17) = ns
                                 dat_i1(wid - 1, 19 + 2 * np) = orient
                             End If
                     End Select
