@@ -65,13 +65,4 @@ Partial Public Class frmMain
 
 #End Region
 
-#Region "Dati"
-	''' <summary>
-	''' Every dimension is an upper bound: 10 x 5 x 5 elements.
-	''' </summary>
-	Private __dat_f2(9, 4, 4) As Double
-	Private __dat_i1(9, 39) As Integer
-	Private __dat_i2(9, 4) As Integer
-	Private __dat_name(9, 4) As String
-#End Region
 End Class

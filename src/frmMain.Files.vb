@@ -175,7 +175,7 @@ Partial Public Class frmMain
 					' Axis slots 0..dat_i0(0) are in use, one more than the span count. Blank ones
 					' are named "#1", "#2", and so on.
 					If i <= dat_i0(0) And axis(i) = "" Then	'	010126 add Then for safety
-						axis(i) = CStr("#") & CStr(i + 1)
+						axis(i) = "#" & (i + 1)
 					End If
 				Next
 

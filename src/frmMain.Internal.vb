@@ -232,7 +232,7 @@ Partial Public Class frmMain
 
     Private Sub SetControl(Optional ByVal nStage As Integer = -1)
         ''全体設定
-        Dim bFalg As Boolean
+        Dim bFlag As Boolean
         Dim i As Integer
         Dim nSpan As Integer
 
@@ -245,35 +245,35 @@ Partial Public Class frmMain
 
         If nStage = 0 Then
             If cboStat.SelectedIndex = 0 Then
-                bFalg = True
+                bFlag = True
             Else
-                bFalg = False
+                bFlag = False
             End If
-            lblCanti.Enabled = bFalg : cboCanti.Enabled = bFalg
+            lblCanti.Enabled = bFlag : cboCanti.Enabled = bFlag
             ''bug fixed No.7 2004/06/16
 
             If cboStat.SelectedIndex <> 1 And cboMethod.SelectedIndex = 0 Then
-                bFalg = True
+                bFlag = True
             Else
-                bFalg = False
+                bFlag = False
             End If
-            lblDatf00.Enabled = bFalg
-            lblDatf01.Enabled = bFalg
-            lblDatf02.Enabled = bFalg
-            lblDatf03.Enabled = bFalg
-            txtDatf00.Enabled = bFalg : txtDatf01.Enabled = bFalg
-            txtDatf02.Enabled = bFalg : txtDatf03.Enabled = bFalg
+            lblDatf00.Enabled = bFlag
+            lblDatf01.Enabled = bFlag
+            lblDatf02.Enabled = bFlag
+            lblDatf03.Enabled = bFlag
+            txtDatf00.Enabled = bFlag : txtDatf01.Enabled = bFlag
+            txtDatf02.Enabled = bFlag : txtDatf03.Enabled = bFlag
 
             ' bug No.6 fixed 2004/05/12
             For i = 0 To 10
                 ' n spans have n + 1 axes, so axes 0 to nSpan + 1 are editable.
                 If i <= nSpan + 1 Then
-                    bFalg = True
+                    bFlag = True
                 Else
-                    bFalg = False
+                    bFlag = False
                 End If
 
-                txtAxis(i).Enabled = bFalg
+                txtAxis(i).Enabled = bFlag
             Next
             ' end bug No.6 fixed 2004/05/12
 
@@ -295,15 +295,15 @@ Partial Public Class frmMain
             Next
 
             If nTarget1 < 0 Then
-                bFalg = False
+                bFlag = False
             Else
-                bFalg = True
+                bFlag = True
             End If
-            radDati10.Enabled = bFalg : radDati11.Enabled = bFalg
-            txtDatf1.Enabled = bFalg : PanelCmq.Enabled = bFalg
-            LinkNextPos1.Enabled = bFalg : LinkBeforePos1.Enabled = bFalg
+            radDati10.Enabled = bFlag : radDati11.Enabled = bFlag
+            txtDatf1.Enabled = bFlag : PanelCmq.Enabled = bFlag
+            LinkNextPos1.Enabled = bFlag : LinkBeforePos1.Enabled = bFlag
             ''2004/07/08追加
-            chkWeight.Enabled = bFalg
+            chkWeight.Enabled = bFlag
 
             For i = 0 To 10
                 ' The labels copy the axis text boxes, not axis(), so unsaved edits show on this
@@ -322,18 +322,18 @@ Partial Public Class frmMain
                 LabelSelect1.Visible = False
             End If
 
-            ' bFalg is still True from the check above, since nTarget1 >= 0 here. The second
+            ' bFlag is still True from the check above, since nTarget1 >= 0 here. The second
             ' option is disabled at position 0, at position 1 when cboStat is 1, and at the last
             ' position when cboStat is 2.
             If (nTarget1 = 0) Then
-                bFalg = False
+                bFlag = False
             ElseIf cboStat.SelectedIndex = 1 And nTarget1 = 1 Then
-                bFalg = False
+                bFlag = False
             ElseIf cboStat.SelectedIndex = 2 And nTarget1 = nSpan Then
-                bFalg = False
+                bFlag = False
             End If
 
-            radDati11.Enabled = bFalg
+            radDati11.Enabled = bFlag
 
             ''次の位置へボタン
             If (nTarget1 = nSpan) Then
@@ -351,16 +351,16 @@ Partial Public Class frmMain
 
             '荷重項目の設定
             If radDati10.Checked = True Then
-                bFalg = True
+                bFlag = True
             Else
-                bFalg = False
+                bFlag = False
             End If
 
-            PanelCmq.Enabled = bFalg
-            txtDatf1.Enabled = bFalg
-            chkWeight.Enabled = bFalg
+            PanelCmq.Enabled = bFlag
+            txtDatf1.Enabled = bFlag
+            chkWeight.Enabled = bFlag
             'チェックの設定 2004/07/08追加
-            If bFalg = True Then
+            If bFlag = True Then
                 '単位長さ荷重入力処理
                 txtDatf1.Enabled = Not (chkWeight.Checked)
             End If
@@ -371,9 +371,9 @@ Partial Public Class frmMain
                 nTarget2 = -1
             End If
 
-            bFalg = chkSection.Checked
+            bFlag = chkSection.Checked
             For i = 0 To 9
-                radPos2(i).Enabled = bFalg
+                radPos2(i).Enabled = bFlag
                 If i <= nSpan Then
                     radPos2(i).Visible = True
                 Else
@@ -390,18 +390,18 @@ Partial Public Class frmMain
                 LabelSelect2.Visible = False
             End If
             ' Section inputs need both chkSection checked and a selected position.
-            If bFalg = True And nTarget2 < 0 Then bFalg = False
+            If bFlag = True And nTarget2 < 0 Then bFlag = False
 
             For i = 0 To 17
-                txtDati(i).Enabled = bFalg
+                txtDati(i).Enabled = bFlag
             Next
 
-            cboBarUse1.Enabled = bFalg : cboBarUse2.Enabled = bFalg
-            txtDatc1.Enabled = bFalg : chkPrint.Enabled = bFalg
-            LinkNextPos2.Enabled = bFalg : LinkBeforePos2.Enabled = bFalg
-            LinkCalc0.Enabled = bFalg : LinkCalc1.Enabled = bFalg
+            cboBarUse1.Enabled = bFlag : cboBarUse2.Enabled = bFlag
+            txtDatc1.Enabled = bFlag : chkPrint.Enabled = bFlag
+            LinkNextPos2.Enabled = bFlag : LinkBeforePos2.Enabled = bFlag
+            LinkCalc0.Enabled = bFlag : LinkCalc1.Enabled = bFlag
             'bug No.6
-            If bFalg = True Then
+            If bFlag = True Then
                 If nTarget2 = nSpan Then
                     LinkNextPos2.Enabled = False
                 Else
@@ -776,8 +776,7 @@ Partial Public Class frmMain
         dat_i0(7) = 4   '鉄筋
         dat_i0(10) = 100
         dat_i0(11) = 200
-        Dim j0 As Integer = 8
-        dat_i0(17) = j0
+        dat_i0(17) = 8
 
         For i = 0 To 9
             For j = 0 To 39

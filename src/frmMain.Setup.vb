@@ -389,8 +389,8 @@ Partial Public Class frmMain
             txtDatf02.Text = ""
             txtDatf03.Text = ""
             txtTawami.Text = "8"
-            txtDatiSt0.Value = CDec(100)
-            txtDatiSt1.Value = CDec(200)
+            txtDatiSt0.Value = 100
+            txtDatiSt1.Value = 200
 
             cboSpan.SelectedIndex = 0
             cboStat.SelectedIndex = 0
@@ -470,9 +470,9 @@ Partial Public Class frmMain
             For i = 0 To 17
                 Select Case i
                     Case 4, 10, 16
-                        txtDati(i).Value = CDec(2)
+                        txtDati(i).Value = 2
                     Case 5, 11, 17
-                        txtDati(i).Value = CDec(200)
+                        txtDati(i).Value = 200
                     Case Else
                         txtDati(i).Value = 0
                 End Select
@@ -540,7 +540,7 @@ Partial Public Class frmMain
             End If
 
             dat_i0(16) = cboM0.SelectedIndex
-            dat_i0(17) = CInt(StrToInt(txtTawami.Text))
+            dat_i0(17) = StrToInt(txtTawami.Text)
 
             dat_f0(6) = StrToFloat(txtAdd1.Text)
             dat_f0(7) = StrToFloat(txtDatf2.Text)

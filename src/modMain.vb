@@ -653,7 +653,7 @@ Module modMain
         Dim n_bar As Integer, t_bar As Integer
         Dim pw(,) As Double, pt As Double, wp As Double, ss As Double, wpt As Double
         Dim xsi As Double, wq() As Double
-        Dim sbar() As Integer, d_len As Double
+        Dim sbar() As Integer, bth As Double
         Dim wi(,) As Integer, wf(,) As Double
         Dim thl As Double
         Dim i As Integer, j As Integer, k As Integer
@@ -689,8 +689,7 @@ Module modMain
         wf(2, 2) = Math.Abs(dat_f1(n, 14))
 
         ReDim wq(1), pw(2, 1), sbar(2)
-        ' d_len holds B here, not the span length.
-        d_len = dat_f1(n, 1)
+        bth = dat_f1(n, 1)
         wd = dat_f1(n, 2)
         For i = 0 To 2
             For j = 0 To 1
@@ -724,14 +723,14 @@ Module modMain
             thl = bar_ft(dat_i0(6), 1)
         End If
         ' sbar is passed ByVal but is an array, so SetBar's −2 marks still reach the checks below.
-        SetBar(wf, wi, sbar, d_len, wd, wb, thl, n_bar, t_bar)
+        SetBar(wf, wi, sbar, bth, wd, wb, thl, n_bar, t_bar)
 
         For i = 0 To 2
             If sbar(i) >= 0 Then
                 For j = 0 To 1
                     '全引張鉄筋断面
                     wq(0) = (wi(i, 2 * j) + wi(i, 2 * j + 1)) * bar_at(n_bar)
-                    pw(i, j) = wq(0) / (d_len * (wd - wf(i, 0)))
+                    pw(i, j) = wq(0) / (bth * (wd - wf(i, 0)))
                     wf(i, 6) = pw(i, sbar(i))
                 Next j
             End If
@@ -744,17 +743,17 @@ Module modMain
                 ' division by zero and gives NaN or infinity instead of throwing.
                 pt = pw(i, (sbar(i) + 1) Mod 2) / pw(i, sbar(i))
                 If i <> 1 Or dat_i0(3) = 1 Then
-                    wq(0) = GetMa(d_len, wd, wf(i, 0), wf(i, 0), wpt, pt, wb, thl, GetN(dat_f0(4)), wp)
+                    wq(0) = GetMa(bth, wd, wf(i, 0), wf(i, 0), wpt, pt, wb, thl, GetN(dat_f0(4)), wp)
                 Else
                     ' Centre without the full check: Ma = at · ft · (7/8)d, with the 1e-6 scaling.
-                    wq(0) = wpt * d_len * (wd - wf(i, 0))
+                    wq(0) = wpt * bth * (wd - wf(i, 0))
                     wq(0) = 0.000001 * wq(0) * thl * (wd - wf(i, 0)) * 7.0 / 8.0
                 End If
                 ' The ratio is left at 0 when Ma is 0.1 or less.
                 If wq(0) > 0.1 Then wf(i, 3) = Math.Abs(wf(i, 1) / wq(0))
                 If dat_i0(4) = 0 Then
                     'Mcr
-                    wf(i, 5) = GetMcr(d_len, wd, wf(i, 0), wf(i, 0), wpt, pt, dat_f0(4), GetN(dat_f0(4)))
+                    wf(i, 5) = GetMcr(bth, wd, wf(i, 0), wf(i, 0), wpt, pt, dat_f0(4), GetN(dat_f0(4)))
                 End If
             End If
 
@@ -804,11 +803,11 @@ Module modMain
                 If pw(0, 0) > 0.1 Then
                     ' Required stirrup ratio 2(Q − α·B·j·fs)/(B·j·ft) + 0.002, never below 0.002.
                     ' Q is in N and j = 7d/8.
-                    wq(0) = 2.0 * (pw(0, 0) - wf(i, 7) * d_len * z * wb)
-                    wq(0) = wq(0) / (d_len * z * thl) + 0.002
+                    wq(0) = 2.0 * (pw(0, 0) - wf(i, 7) * bth * z * wb)
+                    wq(0) = wq(0) / (bth * z * thl) + 0.002
                 End If
                 If wq(0) < 0.002 Then wq(0) = 0.002
-                xsi = wi(i, 4) * bar_at(t_bar) / (d_len * wq(0))
+                xsi = wi(i, 4) * bar_at(t_bar) / (bth * wq(0))
                 ' The pitch steps down from dat_i0(11) in steps of 25 until it reaches 10 × the
                 ' computed pitch or the floor dat_i0(10). For example, start 2000 with 10 × pitch
                 ' = 1830 gives 1825. When the computed pitch is already below the floor, the pitch
@@ -827,7 +826,7 @@ Module modMain
         For i = 0 To 2
             If wi(i, 4) = 0 Or wi(i, 5) = 0 Then
             Else
-                wf(i, 8) = (wi(i, 4) * bar_at(t_bar)) / (d_len * wi(i, 5))
+                wf(i, 8) = (wi(i, 4) * bar_at(t_bar)) / (bth * wi(i, 5))
             End If
         Next i
 
@@ -836,7 +835,7 @@ Module modMain
             ' Only the end sections get a shear check, and only when they have stirrups and a
             ' pitch.
             If i <> 1 And wi(i, 4) <> 0 And wi(i, 5) <> 0 Then
-                ss = GetQa(d_len, wd, wf(i, 0), wb, thl, wf(i, 7), wf(i, 8), dat_i0(14), dat_i0(18))
+                ss = GetQa(bth, wd, wf(i, 0), wb, thl, wf(i, 7), wf(i, 8), dat_i0(14), dat_i0(18))
                 If ss > 0.1 Then wf(i, 4) = wf(i, 2) / ss
             End If
         Next i
@@ -1564,7 +1563,7 @@ Module modMain
         Dim i As Integer, j As Integer, sbt As Integer
         Dim ftg As Single, fth As Single, ftm As Single
         Dim flg As Integer, nType As Integer
-        Dim xfc As Single, bth As Single, ymm As Single, xx As Single, yy As Single, i0 As Single, j0 As Single
+        Dim xfc As Single, y_scale As Single, x_step As Single, xx As Single, yy As Single, i0 As Single, j0 As Single
         Dim ml As Single, mc As Single, mr As Single
         Dim max_moment As Single
 
@@ -1581,17 +1580,17 @@ Module modMain
             End If
         Next i
         ' Scales the largest moment to 1.5 lines. An all-zero moment set divides by zero.
-        bth = 1.5 * line_h / max_moment
+        y_scale = 1.5 * line_h / max_moment
 
         '開始
         x1 *= chrx : y0 *= line_h
-        ml = bth * dat_f1(0, 10)
+        ml = y_scale * dat_f1(0, 10)
 
         sbt = 20
         For i = 1 To dat_i0(0)
             xfc = p * chrx
-            mc = bth * dat_f1(i - 1, 11)
-            mr = bth * dat_f1(i - 1, 12)
+            mc = y_scale * dat_f1(i - 1, 11)
+            mr = y_scale * dat_f1(i - 1, 12)
             nType = 0
             If dat_i0(13) = 1 Then
                 nType = 2
@@ -1602,7 +1601,7 @@ Module modMain
             End If
             PrintGrayLine(g, x1, y0, x1, y0 - ml)
             PrintGrayLine(g, x1 + xfc, y0, x1 + xfc, y0 - mr)
-            ymm = xfc / sbt
+            x_step = xfc / sbt
 
             If nType = 0 Then
                 ' Parabola through ml at the left end, −mc at midspan and mr at the right end. The
@@ -1614,7 +1613,7 @@ Module modMain
                 i0 = 0.0
                 yy = ftg * i0 * i0 + fth * i0 + ftm
                 For j = 1 To sbt
-                    j0 = i0 + ymm
+                    j0 = i0 + x_step
                     xx = ftg * j0 * j0 + fth * j0 + ftm
                     PrintGrayLine(g, x1 + i0, y0 - yy, x1 + j0, y0 - xx)
                     i0 = j0 : yy = xx
@@ -1623,7 +1622,7 @@ Module modMain
                 ftg = mr / xfc / xfc
                 i0 = 0.0 : yy = 0.0
                 For j = 1 To sbt
-                    j0 = i0 + ymm
+                    j0 = i0 + x_step
                     xx = ftg * j0 * j0
                     PrintGrayLine(g, x1 + i0, y0 - yy, x1 + j0, y0 - xx)
                     i0 = j0 : yy = xx
@@ -1632,7 +1631,7 @@ Module modMain
                 ftg = ml / xfc / xfc
                 i0 = 0.0 : yy = ml
                 For j = 1 To sbt
-                    j0 = i0 + ymm
+                    j0 = i0 + x_step
                     xx = ftg * (j0 - xfc) * (j0 - xfc)
                     PrintGrayLine(g, x1 + i0, y0 - yy, x1 + j0, y0 - xx)
                     i0 = j0 : yy = xx
