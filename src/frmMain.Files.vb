@@ -803,16 +803,16 @@ Partial Public Class frmMain
         ' Arrays are sized with span as the upper bound, giving span+1 rows and span+2 axes.
         If span < 0 Then span = 0
         With src
-            ReDim .dat_f0(11)
-            ReDim .dat_f1(span, 39)
+            ReDim .dat_f0(A_DATF0)
+            ReDim .dat_f1(span, A_DATF1)
             ReDim .dat_f2(span, 25)
-			ReDim .dat_f3(span, 7)
-            ReDim .dat_i0(21)
-			ReDim .dat_i1(span, 39)
-            ReDim .dat_i2(span, 4)
+			ReDim .dat_f3(span, A_DATF3)
+            ReDim .dat_i0(A_DATI0)
+			ReDim .dat_i1(span, A_DATI1)
+            ReDim .dat_i2(span, MAX_LOAD)
             ReDim .dat_c1(span)
             ReDim .axis(span + 1)		'2003/05/08 why was this "axis(span + 1)"
-            ReDim .dat_name(span, 4)
+            ReDim .dat_name(span, MAX_LOAD)
         End With
     End Sub
 	'*-------------------------------------------------------------------------------
@@ -828,35 +828,35 @@ Partial Public Class frmMain
 
 		With dst
 			.title = src.title
-			For i = 0 To 11
+			For i = 0 To A_DATF0
 				.dat_f0(i) = src.dat_f0(i)
 			Next
 
 			' The bounds match InitBufData, so dst must be sized for at least span spans.
 			For i = 0 To span
-				For j = 0 To 39
+				For j = 0 To A_DATF1
 					.dat_f1(i, j) = src.dat_f1(i, j)
 				Next
 				For j = 0 To 25
 					.dat_f2(i, j) = src.dat_f2(i, j)
 				Next
-				For j = 0 To 7
+				For j = 0 To A_DATF3
 					.dat_f3(i, j) = src.dat_f3(i, j)
 				Next
 			Next
 
-			For i = 0 To 21
+			For i = 0 To A_DATI0
 				.dat_i0(i) = src.dat_i0(i)
 			Next
 			For i = 0 To span
-				For j = 0 To 39
+				For j = 0 To A_DATI1
 					.dat_i1(i, j) = src.dat_i1(i, j)
 				Next
-				For j = 0 To 4
+				For j = 0 To MAX_LOAD
 					.dat_i2(i, j) = src.dat_i2(i, j)
 				Next
 				.dat_c1(i) = src.dat_c1(i)
-				For j = 0 To 4
+				For j = 0 To MAX_LOAD
 					.dat_name(i, j) = src.dat_name(i, j)
 				Next
 			Next

@@ -126,7 +126,7 @@ Partial Public Class frmMain
             chkWeight.Checked = IntToBool(dat_i1(nTarget1, 37))
 
             ''外力指定
-            For j = 0 To 4
+            For j = 0 To MAX_LOAD
                 ShowLoadData(j)
             Next
 
@@ -191,7 +191,7 @@ Partial Public Class frmMain
         If nType <= 0 Or nType > MAX_CMQ_TYPE Then Exit Sub
 
         head_cmq(0) = dat_f1(nTarget1, 0)
-        For i = 0 To 4
+        For i = 0 To A_DATF2
             head_cmq(i + 1) = dat_f2(nTarget1, j, i)
         Next
         For i = 1 To load_def(nType, 0)
@@ -620,13 +620,13 @@ Partial Public Class frmMain
         If Not (Data(n).title = title) Then change += 1
         Data(n).title = title
 
-        For i = 0 To 11
+        For i = 0 To A_DATF0
             change += CompareFloat(Data(n).dat_f0(i), dat_f0(i))
 
         Next
 
-        For i = 0 To 9
-            For j = 0 To 39
+        For i = 0 To MAX_SPAN
+            For j = 0 To A_DATF1
                 ' Only dat_f1 columns 0-3 and 35 count as changes. The other columns are copied
                 ' over without counting.
                 If j < 4 Or j = 35 Then
@@ -639,33 +639,33 @@ Partial Public Class frmMain
             ' The 5 x 5 dat_f2 block of each span is flattened row by row into l = j * 5 + k; for
             ' example j = 2, k = 3 gives l = 13. GetOneData must undo it in the same order.
             l = 0
-            For j = 0 To 4
-                For k = 0 To 4
+            For j = 0 To MAX_LOAD
+                For k = 0 To A_DATF2
                     change += CompareFloat(Data(n).dat_f2(i, l), dat_f2(i, j, k))
                     l += 1
                 Next
             Next
 
             ' dat_f3 is copied without counting, so differences in it never raise DataChanged.
-            For j = 0 To 7
+            For j = 0 To A_DATF3
                 Data(n).dat_f3(i, j) = dat_f3(i, j)
             Next
         Next
 
-        For i = 0 To 21
+        For i = 0 To A_DATI0
             change += CompareInt(Data(n).dat_i0(i), dat_i0(i))
         Next
 
-        For i = 0 To 9
-            For j = 0 To 39
+        For i = 0 To MAX_SPAN
+            For j = 0 To A_DATI1
                 change += CompareInt(Data(n).dat_i1(i, j), dat_i1(i, j))
             Next
-            For j = 0 To 4
+            For j = 0 To MAX_LOAD
                 change += CompareInt(Data(n).dat_i2(i, j), dat_i2(i, j))
             Next
             If Not (Data(n).dat_c1(i) = dat_c1(i)) Then change += 1
             Data(n).dat_c1(i) = dat_c1(i)
-            For j = 0 To 4
+            For j = 0 To MAX_LOAD
                 If Not (Data(n).dat_name(i, j) = dat_name(i, j)) Then change += 1
                 Data(n).dat_name(i, j) = dat_name(i, j)
             Next
@@ -691,42 +691,42 @@ Partial Public Class frmMain
         Dim i, j, k, l As Integer
 
         title = Data(n).title
-        For i = 0 To 11
+        For i = 0 To A_DATF0
             dat_f0(i) = Data(n).dat_f0(i)
         Next
 
 
-        For i = 0 To 9
-            For j = 0 To 39
+        For i = 0 To MAX_SPAN
+            For j = 0 To A_DATF1
                 dat_f1(i, j) = Data(n).dat_f1(i, j)
             Next
 
             l = 0
-            For j = 0 To 4
-                For k = 0 To 4
+            For j = 0 To MAX_LOAD
+                For k = 0 To A_DATF2
                     dat_f2(i, j, k) = Data(n).dat_f2(i, l)
                     l = l + 1
                 Next
             Next
 
-            For j = 0 To 7
+            For j = 0 To A_DATF3
                 dat_f3(i, j) = Data(n).dat_f3(i, j)
             Next
         Next
 
-        For i = 0 To 21
+        For i = 0 To A_DATI0
             dat_i0(i) = Data(n).dat_i0(i)
         Next
 
-        For i = 0 To 9
-            For j = 0 To 39
+        For i = 0 To MAX_SPAN
+            For j = 0 To A_DATI1
                 dat_i1(i, j) = Data(n).dat_i1(i, j)
             Next
-            For j = 0 To 4
+            For j = 0 To MAX_LOAD
                 dat_i2(i, j) = Data(n).dat_i2(i, j)
             Next
             dat_c1(i) = Data(n).dat_c1(i)
-            For j = 0 To 4
+            For j = 0 To MAX_LOAD
                 dat_name(i, j) = Data(n).dat_name(i, j)
             Next
         Next
@@ -744,23 +744,23 @@ Partial Public Class frmMain
         ' flattened values.
         ReDim Preserve Data(n)
 
-        ReDim Data(n).dat_f0(11)
-        ReDim Data(n).dat_f1(9, 39)
-        ReDim Data(n).dat_f2(9, 25)
-        ReDim Data(n).dat_f3(9, 7)
-        ReDim Data(n).dat_i0(21)
-        ReDim Data(n).dat_i1(9, 39)
-        ReDim Data(n).dat_i2(9, 4)
-        ReDim Data(n).dat_c1(9)
+        ReDim Data(n).dat_f0(A_DATF0)
+        ReDim Data(n).dat_f1(MAX_SPAN, A_DATF1)
+        ReDim Data(n).dat_f2(MAX_SPAN, 25)
+        ReDim Data(n).dat_f3(MAX_SPAN, A_DATF3)
+        ReDim Data(n).dat_i0(A_DATI0)
+        ReDim Data(n).dat_i1(MAX_SPAN, A_DATI1)
+        ReDim Data(n).dat_i2(MAX_SPAN, MAX_LOAD)
+        ReDim Data(n).dat_c1(MAX_SPAN)
         ReDim Data(n).axis(10)
-        ReDim Data(n).dat_name(9, 4)
+        ReDim Data(n).dat_name(MAX_SPAN, MAX_LOAD)
 
     End Sub
 
     Private Sub SetDefault() ''2004/04/14 Rev.04(Wed)
         Dim i, j, k As Integer
 
-        For i = 0 To 11
+        For i = 0 To A_DATF0
             dat_f0(i) = 0
         Next
 
@@ -768,7 +768,7 @@ Partial Public Class frmMain
         dat_f0(5) = 40
         dat_f0(6) = 2.1
 
-        For i = 0 To 21
+        For i = 0 To A_DATI0
             dat_i0(i) = 0
         Next
 
@@ -778,12 +778,12 @@ Partial Public Class frmMain
         dat_i0(11) = 200
         dat_i0(17) = 8
 
-        For i = 0 To 9
-            For j = 0 To 39
+        For i = 0 To MAX_SPAN
+            For j = 0 To A_DATF1
                 dat_f1(i, j) = 0
             Next
 
-            For j = 0 To 39
+            For j = 0 To A_DATI1
                 ' Columns 18-23 alternate 2 and 200 and feed the last two txtDati boxes of each
                 ' row.
                 If j = 18 Or j = 20 Or j = 22 Then
@@ -799,8 +799,8 @@ Partial Public Class frmMain
             dat_i1(i, 4) = -1
             dat_i1(i, 17) = -1
 
-            For j = 0 To 4
-                For k = 0 To 4
+            For j = 0 To MAX_LOAD
+                For k = 0 To A_DATF2
                     dat_f2(i, j, k) = 0
                 Next
                 dat_i2(i, j) = 0

@@ -442,7 +442,7 @@ Partial Public Class frmMain
             lblSpan.Text = ""
             radDati10.Checked = True
             chkWeight.Checked = False
-            For i = 0 To 4
+            For i = 0 To MAX_LOAD
                 InitLoadData(i)
             Next
 
@@ -561,7 +561,7 @@ Partial Public Class frmMain
 
             ' Only columns 0 to 2 and 35 are reset for all ten rows. Rows past lvBeamData's item
             ' count keep 0 in those columns.
-            For i = 0 To 9
+            For i = 0 To MAX_SPAN
                 For j = 0 To 2
                     dat_f1(i, j) = 0
                 Next j

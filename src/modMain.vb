@@ -100,7 +100,7 @@ Module modMain
             For j As Integer = 4 To 34
                 dat_f1(k, j) = 0.0
             Next j
-            For j As Integer = 0 To 7
+            For j As Integer = 0 To A_DATF3
                 dat_f3(k, j) = 0.0
             Next j
         Next k
@@ -234,7 +234,7 @@ Module modMain
                 If flg = 0 And nCmq > MAX_CMQ_NORMAL Then Return 0
                 If flg = 1 And nCmq <= MAX_CMQ_NORMAL Then Return 0
                 '数値の取得
-                For j As Integer = 0 To 4
+                For j As Integer = 0 To A_DATF2
                     head_cmq(j + 1) = dat_f2(k, i, j)
                 Next j
                 '荷重項を求める
@@ -1315,7 +1315,7 @@ Module modMain
             If dat_i1(wpos_y, 27 + k) > 0 Then
                 If wx > 0 Then cur_x += pr_scale_x * center_max
                 wx += 1
-                For j As Integer = 0 To 4
+                For j As Integer = 0 To A_DATF2
                     head_cmq(j + 1) = dat_f2(wpos_y, k, j)
                 Next j
                 PrintLoadShape(g, dat_i1(wpos_y, 27 + k), head_cmq, lin_x, lin_y, 90.0)
@@ -1771,16 +1771,16 @@ Module modMain
                 End If
 
                 '荷重データ
-                For j = 0 To 4
+                For j = 0 To MAX_LOAD
                     nList(j) = dat_i1(n, 27 + j)
                     nSs(j) = dat_i2(n, j)
                 Next j
 
                 nCnt = 0
-                For j = 0 To 4
+                For j = 0 To MAX_LOAD
                     If nList(j) > 0 Then
                         nCnt += 1
-                        For i = 0 To 4
+                        For i = 0 To A_DATF2
                             f(i + 1) = dat_f2(n, j, i)
                         Next i
                         WriteCmqData(sw, nList(j), f, nSs(j), dat_name(n, j), nCnt, 3)
@@ -2042,7 +2042,7 @@ Module modMain
                                     0 < nLoadIndex And nLoadIndex <= MAX_CMQ_TYPE Then
                                 dat_i1(wid - 1, 27 + nCnt) = nLoadIndex
                                 dat_i1(wid - 1, 32 + nCnt) = nLoad
-                                For j = 0 To 4
+                                For j = 0 To A_DATF2
                                     dat_f2(wid - 1, nCnt, j) = param(j + 1)
                                 Next j
                                 dat_i2(wid - 1, nCnt) = nBoth
