@@ -44,9 +44,6 @@ Partial Public Class frmMain
 #Region "Input Variables"
 	' Calculators' Input Variables
 	Private txtAxis(10) As TextBox
-	''' <summary>
-	''' VB array bounds are upper indices, so each radio array holds ten elements, 0 to 9.
-	''' </summary>
 	Private radPos1(9) As RadioButton
 	Private radPos2(9) As RadioButton
 	Private lblAxis1(10) As Label

@@ -4,8 +4,6 @@ Imports System.IO
 Partial Public Class frmMain
 	Inherits System.Windows.Forms.Form
 
-	'[*2] Data changed flag (document save)
-
 	'*-------------------------------------------------------------------------------
 	'*  Function : FileToData
 	'*  Content  : Read Data form Old-formatted/Xml File, 

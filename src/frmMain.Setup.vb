@@ -485,7 +485,6 @@ Partial Public Class frmMain
             Dim ii, jj As Integer
             For ii = 0 To 9
                 For jj = 0 To 6
-                    ' Item takes a row from 0 to 9 and a column from 0 to 6.
                     DataGridRes.Item(ii, jj) = ""
                 Next
             Next
@@ -595,8 +594,6 @@ Partial Public Class frmMain
             dat_i0(7) = cboBar1.SelectedIndex
             dat_i0(8) = cboBarMat2.SelectedIndex
             dat_i0(9) = cboBar2.SelectedIndex
-            ' CInt on a Decimal rounds to the nearest integer, with halves going to even, rather
-            ' than truncating.
             dat_i0(10) = CInt(txtDatiSt0.Value)
             dat_i0(11) = CInt(txtDatiSt1.Value)
 

@@ -29,22 +29,10 @@ Partial Public Class frmMain
     ' データ定義
     Private Counter As Integer                  ' データ数保持
     Private CurMode As Integer                  ' 入力モードカウンタ
-    ''' <summary>
-    ''' An array declared without bounds is Nothing until it is sized or assigned. Indexing it or
-    ''' reading its Length before then throws NullReferenceException.
-    ''' </summary>
     Private Data() As OneData                   ' データ入力（クリッカブルマップを兼用）
 
-    ''' <summary>
-    ''' Until assigned, this String is Nothing, not an empty string. The VB = operator treats
-    ''' Nothing as equal to "", but calling a String member such as Length on it throws.
-    ''' </summary>
     Private CurPath As String                   ' データパス
     Private CurName As String                   ' データファイル名
-    ''' <summary>
-    ''' This is an Integer, not a Boolean, so a test against True compares it with -1 under VB
-    ''' conversion rules.
-    ''' </summary>
     Private DataChanged As Integer              ' データ更新フラグ
     Private RecentFile As String                ' 最近使用されたデータ
 
