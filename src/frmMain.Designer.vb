@@ -789,7 +789,7 @@ Partial Class frmMain
         Me.btnNewData.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.btnNewData.Name = "btnNewData"
         Me.btnNewData.Size = New System.Drawing.Size(30, 24)
-        Me.btnNewData.ToolTipText = Me.TITLE_NEW
+        Me.btnNewData.ToolTipText = "新しいデータ"
         '
         'btnPutData
         '

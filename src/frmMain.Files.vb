@@ -754,13 +754,13 @@ Partial Public Class frmMain
 				If (reader.NodeType = Xml.XmlNodeType.Element) Then
 					FieldName = reader.Name
 					Select Case FieldName
-						Case "基本条件"
+						Case TAG_CONTENTS1
 							nRet = modMain.ReadXml1(reader)
-						Case "準備計算"
+						Case TAG_CONTENTS2
 							nRet2 = modMain.ReadXml2(reader)
-						Case "応力計算"
+						Case TAG_CONTENTS3
 							nRet3 = modMain.ReadXml3(reader)
-						Case "断面計算"
+						Case TAG_CONTENTS4
 							nRet4 = modMain.ReadXml4(reader)
 						Case Else
 					End Select

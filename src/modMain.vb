@@ -1410,7 +1410,7 @@ Module modMain
         Dim fnMiddle As New Font("ＭＳ ゴシック", pr_font_size1)
 
         If nFlag = 1 Then
-            Print_1(g, fnMiddle, 1.0, 2.0, TAG_CONTENTS4)
+            Print_1(g, fnMiddle, 1.0, 2.0, "断面計算")
             cur_y += 2.0 * line_h
         End If
         pr_scale_x = 1.0 : pr_scale_y = 1.0
