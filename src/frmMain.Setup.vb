@@ -330,10 +330,10 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Loads a data file, as the command line and 開く give it, and shows its first case.
     ''' </summary>
-    Private Sub OpenFile(ByVal temp As String)
+    Private Sub OpenFile(ByVal aPath As String)
         ' The list is rebuilt only when FileToData returns a positive count. TITLE_NEW is
         ' appended after the Counter loaded titles, at index Counter.
-        If FileToData(temp) > 0 Then
+        If FileToData(aPath) > 0 Then
             cboTitle.Tag = 0            '注！
             cboTitle.Items.Clear()
             Dim j0 As Integer
@@ -350,8 +350,8 @@ Partial Public Class frmMain
             SetStatus()
 
             ' A file read from XML has no path of its own to be saved to.
-            If IsXml(temp) = False Then
-                CurPath = temp
+            If IsXml(aPath) = False Then
+                CurPath = aPath
                 CurName = Path.GetFileNameWithoutExtension(CurPath)
             Else
                 CurPath = "" : CurName = ""
